@@ -1,0 +1,51 @@
+Partial Class Form1
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents WeaponStatInc2 As System.Windows.Forms.TextBox
+    Friend WithEvents WeaponStatInc3 As System.Windows.Forms.TextBox
+    Friend WithEvents WeaponStatInc4 As System.Windows.Forms.TextBox
+    Friend WithEvents WeaponStatInc1 As System.Windows.Forms.TextBox
+    Friend WithEvents WeaponStat3 As System.Windows.Forms.ComboBox
+    Friend WithEvents WeaponStat4 As System.Windows.Forms.ComboBox
+    Friend WithEvents WeaponStat1 As System.Windows.Forms.ComboBox
+    Friend WithEvents WeaponStat2 As System.Windows.Forms.ComboBox
+    Friend WithEvents WeaponEquipSephiroth As System.Windows.Forms.CheckBox
+    Friend WithEvents WeaponEquipYoungCloud As System.Windows.Forms.CheckBox
+    Friend WithEvents WeaponEquipCid As System.Windows.Forms.CheckBox
+    Friend WithEvents WeaponEquipVincent As System.Windows.Forms.CheckBox
+    Friend WithEvents WeaponEquipCloud As System.Windows.Forms.CheckBox
+    Friend WithEvents WeaponEquipCait As System.Windows.Forms.CheckBox
+    Friend WithEvents WeaponEquipYuffie As System.Windows.Forms.CheckBox
+    Friend WithEvents WeaponEquipRed As System.Windows.Forms.CheckBox
+    Friend WithEvents WeaponEquipAeris As System.Windows.Forms.CheckBox
+    Friend WithEvents WeaponEquipBarret As System.Windows.Forms.CheckBox
+    Friend WithEvents WeaponEquipTifa As System.Windows.Forms.CheckBox
+    Friend WithEvents WeaponModel As System.Windows.Forms.TextBox
+    Friend WithEvents WeaponHit As System.Windows.Forms.TextBox
+    Friend WithEvents WeaponCritHit As System.Windows.Forms.TextBox
+    Friend WithEvents WeaponMateriaGrowth As System.Windows.Forms.ComboBox
+    Friend WithEvents WeaponStatusAttack As System.Windows.Forms.ComboBox
+    Friend WithEvents WeaponAttack As System.Windows.Forms.TextBox
+    Friend WithEvents WeaponMateria7 As System.Windows.Forms.PictureBox
+    Friend WithEvents WeaponMateria6 As System.Windows.Forms.PictureBox
+    Friend WithEvents WeaponMateria5 As System.Windows.Forms.PictureBox
+    Friend WithEvents WeaponMateria4 As System.Windows.Forms.PictureBox
+    Friend WithEvents WeaponMateria3 As System.Windows.Forms.PictureBox
+    Friend WithEvents WeaponMateria2 As System.Windows.Forms.PictureBox
+    Friend WithEvents WeaponMateria1 As System.Windows.Forms.PictureBox
+    Friend WithEvents WeaponMateria0 As System.Windows.Forms.PictureBox
+    Friend WithEvents GroupBox7 As System.Windows.Forms.GroupBox
+    Friend WithEvents WeaponElemHidden As System.Windows.Forms.CheckBox
+    Friend WithEvents WeaponElemShout As System.Windows.Forms.CheckBox
+    Friend WithEvents WeaponElemPunch As System.Windows.Forms.CheckBox
+    Friend WithEvents WeaponElemShoot As System.Windows.Forms.CheckBox
+    Friend WithEvents WeaponElemHit As System.Windows.Forms.CheckBox
+    Friend WithEvents WeaponElemCut As System.Windows.Forms.CheckBox
+    Friend WithEvents WeaponElemHealth As System.Windows.Forms.CheckBox
+    Friend WithEvents WeaponElemHoly As System.Windows.Forms.CheckBox
+    Friend WithEvents WeaponElemWind As System.Windows.Forms.CheckBox
+    Friend WithEvents WeaponElemWater As System.Windows.Forms.CheckBox
+    Friend WithEvents WeaponElemGravity As System.Windows.Forms.CheckBox
+    Friend WithEvents WeaponElemPoison As System.Windows.Forms.CheckBox
+    Friend WithEvents WeaponElemEarth As System.Windows.Forms.CheckBox
+End Class

@@ -1,0 +1,51 @@
+Partial Class Form1
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents ArmorStatusDef As System.Windows.Forms.ComboBox
+    Friend WithEvents ArmorDefense As System.Windows.Forms.TextBox
+    Friend WithEvents ArmorMateria7 As System.Windows.Forms.PictureBox
+    Friend WithEvents ArmorMateria6 As System.Windows.Forms.PictureBox
+    Friend WithEvents ArmorMateria5 As System.Windows.Forms.PictureBox
+    Friend WithEvents ArmorMateria4 As System.Windows.Forms.PictureBox
+    Friend WithEvents ArmorMateria3 As System.Windows.Forms.PictureBox
+    Friend WithEvents ArmorMateria2 As System.Windows.Forms.PictureBox
+    Friend WithEvents ArmorMateria1 As System.Windows.Forms.PictureBox
+    Friend WithEvents ArmorMateria0 As System.Windows.Forms.PictureBox
+    Friend WithEvents ArmorMDefenseMiss As System.Windows.Forms.TextBox
+    Friend WithEvents ArmorStatInc1 As System.Windows.Forms.TextBox
+    Friend WithEvents ArmorStatInc2 As System.Windows.Forms.TextBox
+    Friend WithEvents ArmorStatInc3 As System.Windows.Forms.TextBox
+    Friend WithEvents ArmorStatInc0 As System.Windows.Forms.TextBox
+    Friend WithEvents ArmorStat3 As System.Windows.Forms.ComboBox
+    Friend WithEvents ArmorStat4 As System.Windows.Forms.ComboBox
+    Friend WithEvents ArmorStat1 As System.Windows.Forms.ComboBox
+    Friend WithEvents ArmorStat2 As System.Windows.Forms.ComboBox
+    Friend WithEvents GroupBox17 As System.Windows.Forms.GroupBox
+    Friend WithEvents AccessoryStatusImprisoned As System.Windows.Forms.CheckBox
+    Friend WithEvents AccessoryStatusLuckyGirl As System.Windows.Forms.CheckBox
+    Friend WithEvents AccessoryStatusResist As System.Windows.Forms.CheckBox
+    Friend WithEvents AccessoryStatusDeathForce As System.Windows.Forms.CheckBox
+    Friend WithEvents AccessoryStatusDualDrain As System.Windows.Forms.CheckBox
+    Friend WithEvents AccessoryStatusDarkness As System.Windows.Forms.CheckBox
+    Friend WithEvents AccessoryStatusParalysis As System.Windows.Forms.CheckBox
+    Friend WithEvents AccessoryStatusPeerless As System.Windows.Forms.CheckBox
+    Friend WithEvents AccessoryStatusBerserk As System.Windows.Forms.CheckBox
+    Friend WithEvents AccessoryStatusManip As System.Windows.Forms.CheckBox
+    Friend WithEvents AccessoryStatusDSentence As System.Windows.Forms.CheckBox
+    Friend WithEvents AccessoryStatusShield As System.Windows.Forms.CheckBox
+    Friend WithEvents AccessoryStatusDual As System.Windows.Forms.CheckBox
+    Friend WithEvents AccessoryStatusReflect As System.Windows.Forms.CheckBox
+    Friend WithEvents AccessoryStatusMBarrier As System.Windows.Forms.CheckBox
+    Friend WithEvents AccessoryStatusBarrier As System.Windows.Forms.CheckBox
+    Friend WithEvents AccessoryStatusRegen As System.Windows.Forms.CheckBox
+    Friend WithEvents AccessoryStatusPetrify As System.Windows.Forms.CheckBox
+    Friend WithEvents AccessoryStatusSlowNumb As System.Windows.Forms.CheckBox
+    Friend WithEvents AccessoryStatusMini As System.Windows.Forms.CheckBox
+    Friend WithEvents AccessoryStatusFrog As System.Windows.Forms.CheckBox
+    Friend WithEvents AccessoryStatusStop As System.Windows.Forms.CheckBox
+    Friend WithEvents AccessoryStatusSlow As System.Windows.Forms.CheckBox
+    Friend WithEvents AccessoryStatusHaste As System.Windows.Forms.CheckBox
+    Friend WithEvents AccessoryStatusSilence As System.Windows.Forms.CheckBox
+    Friend WithEvents AccessoryStatusConfusion As System.Windows.Forms.CheckBox
+    Friend WithEvents AccessoryStatusFury As System.Windows.Forms.CheckBox
+End Class

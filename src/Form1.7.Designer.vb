@@ -1,0 +1,55 @@
+Partial Class Form1
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents AccessoryStatusSadness As System.Windows.Forms.CheckBox
+    Friend WithEvents AccessoryStatusPoison As System.Windows.Forms.CheckBox
+    Friend WithEvents AccessoryStatusSleep As System.Windows.Forms.CheckBox
+    Friend WithEvents AccessoryStatusNearDeath As System.Windows.Forms.CheckBox
+    Friend WithEvents AccessoryStatusDeath As System.Windows.Forms.CheckBox
+    Friend WithEvents AccessoryStatInc1 As System.Windows.Forms.TextBox
+    Friend WithEvents AccessoryStatInc0 As System.Windows.Forms.TextBox
+    Friend WithEvents AccessoryStat0 As System.Windows.Forms.ComboBox
+    Friend WithEvents AccessoryStat1 As System.Windows.Forms.ComboBox
+    Friend WithEvents AccessoryEquipTifa As System.Windows.Forms.CheckBox
+    Friend WithEvents AccessoryEquipBarret As System.Windows.Forms.CheckBox
+    Friend WithEvents AccessoryEquipSephiroth As System.Windows.Forms.CheckBox
+    Friend WithEvents AccessoryEquipYoungCloud As System.Windows.Forms.CheckBox
+    Friend WithEvents AccessoryEquipCid As System.Windows.Forms.CheckBox
+    Friend WithEvents AccessoryEquipVincent As System.Windows.Forms.CheckBox
+    Friend WithEvents AccessoryEquipCloud As System.Windows.Forms.CheckBox
+    Friend WithEvents AccessoryEquipCait As System.Windows.Forms.CheckBox
+    Friend WithEvents AccessoryEquipYuffie As System.Windows.Forms.CheckBox
+    Friend WithEvents AccessoryEquipRed As System.Windows.Forms.CheckBox
+    Friend WithEvents AccessoryEquipAeris As System.Windows.Forms.CheckBox
+    Friend WithEvents AccessoryElemDefAbsorb As System.Windows.Forms.RadioButton
+    Friend WithEvents AccessoryElemDefNullify As System.Windows.Forms.RadioButton
+    Friend WithEvents AccessoryElemDefHalve As System.Windows.Forms.RadioButton
+    Friend WithEvents AccessoryElemDefNone As System.Windows.Forms.RadioButton
+    Friend WithEvents AccessoryUseShops As System.Windows.Forms.CheckBox
+    Friend WithEvents AccessoryUseBattle As System.Windows.Forms.CheckBox
+    Friend WithEvents AccessoryUseItem As System.Windows.Forms.CheckBox
+    Friend WithEvents AccessorySpecial As System.Windows.Forms.ComboBox
+    Friend WithEvents Label62 As System.Windows.Forms.Label
+    Friend WithEvents GroupBox18 As System.Windows.Forms.GroupBox
+    Friend WithEvents MateriaStatusBerserk As System.Windows.Forms.CheckBox
+    Friend WithEvents MateriaStatusManip As System.Windows.Forms.CheckBox
+    Friend WithEvents MateriaStatusDSentence As System.Windows.Forms.CheckBox
+    Friend WithEvents MateriaStatusShield As System.Windows.Forms.CheckBox
+    Friend WithEvents MateriaStatusDual As System.Windows.Forms.CheckBox
+    Friend WithEvents MateriaStatusReflect As System.Windows.Forms.CheckBox
+    Friend WithEvents MateriaStatusMBarrier As System.Windows.Forms.CheckBox
+    Friend WithEvents MateriaStatusBarrier As System.Windows.Forms.CheckBox
+    Friend WithEvents MateriaStatusRegen As System.Windows.Forms.CheckBox
+    Friend WithEvents MateriaStatusPetrify As System.Windows.Forms.CheckBox
+    Friend WithEvents MateriaStatusSlowNumb As System.Windows.Forms.CheckBox
+    Friend WithEvents MateriaStatusMini As System.Windows.Forms.CheckBox
+    Friend WithEvents MateriaStatusFrog As System.Windows.Forms.CheckBox
+    Friend WithEvents MateriaStatusStop As System.Windows.Forms.CheckBox
+    Friend WithEvents MateriaStatusSlow As System.Windows.Forms.CheckBox
+    Friend WithEvents MateriaStatusHaste As System.Windows.Forms.CheckBox
+    Friend WithEvents MateriaStatusSilence As System.Windows.Forms.CheckBox
+    Friend WithEvents MateriaStatusConfusion As System.Windows.Forms.CheckBox
+    Friend WithEvents MateriaStatusFury As System.Windows.Forms.CheckBox
+    Friend WithEvents MateriaStatusSadness As System.Windows.Forms.CheckBox
+    Friend WithEvents MateriaStatusPoison As System.Windows.Forms.CheckBox
+End Class

@@ -1,0 +1,50 @@
+Partial Class Form1
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents RemoveStartingItem As System.Windows.Forms.Button
+    Friend WithEvents RemoveStartingMateria As System.Windows.Forms.Button
+    Friend WithEvents StartingMateria As System.Windows.Forms.ListBox
+    Friend WithEvents Label105 As System.Windows.Forms.Label
+    Friend WithEvents StartingMateriaAP As System.Windows.Forms.TrackBar
+    Friend WithEvents MateriaGrid As System.Windows.Forms.DataGridView
+    Friend WithEvents StartingItemCount As System.Windows.Forms.TrackBar
+    Friend WithEvents Label106 As System.Windows.Forms.Label
+    Friend WithEvents ItemGrid As System.Windows.Forms.DataGridView
+    Friend WithEvents DataGridViewTextBoxColumn1 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn2 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents InitialCharacterPortrait As System.Windows.Forms.ComboBox
+    Friend WithEvents InitialCharacterLevel As System.Windows.Forms.TextBox
+    Friend WithEvents InitialCharacterName As System.Windows.Forms.TextBox
+    Friend WithEvents InitialCharacterFlag1 As System.Windows.Forms.CheckBox
+    Friend WithEvents InitialCharacterFlag2 As System.Windows.Forms.CheckBox
+    Friend WithEvents InitialCharacterFlag3 As System.Windows.Forms.CheckBox
+    Friend WithEvents InitialCharacterFlag4 As System.Windows.Forms.CheckBox
+    Friend WithEvents InitialCharacterFlag5 As System.Windows.Forms.CheckBox
+    Friend WithEvents InitialCharacterFlag6 As System.Windows.Forms.CheckBox
+    Friend WithEvents InitialCharacterFlag7 As System.Windows.Forms.CheckBox
+    Friend WithEvents InitialCharacterFlag0 As System.Windows.Forms.CheckBox
+    Friend WithEvents InitialCharacterBackRow As System.Windows.Forms.CheckBox
+    Friend WithEvents InitialCharacterLevelProgress As System.Windows.Forms.TrackBar
+    Friend WithEvents InitialCharacterNeededEXP As System.Windows.Forms.TextBox
+    Friend WithEvents InitialCharacterCurrentEXP As System.Windows.Forms.TextBox
+    Friend WithEvents InitialCharacterUnknown As System.Windows.Forms.TextBox
+    Friend WithEvents GroupBox20 As System.Windows.Forms.GroupBox
+    Friend WithEvents InitialCharacterKills As System.Windows.Forms.TextBox
+    Friend WithEvents InitialLimit31Uses As System.Windows.Forms.TextBox
+    Friend WithEvents InitialLimit21Uses As System.Windows.Forms.TextBox
+    Friend WithEvents InitialLimit11Uses As System.Windows.Forms.TextBox
+    Friend WithEvents InitialLimit43 As System.Windows.Forms.CheckBox
+    Friend WithEvents InitialLimit42 As System.Windows.Forms.CheckBox
+    Friend WithEvents InitialLimit41 As System.Windows.Forms.CheckBox
+    Friend WithEvents InitialLimit33 As System.Windows.Forms.CheckBox
+    Friend WithEvents InitialLimit32 As System.Windows.Forms.CheckBox
+    Friend WithEvents InitialLimit31 As System.Windows.Forms.CheckBox
+    Friend WithEvents InitialLimit23 As System.Windows.Forms.CheckBox
+    Friend WithEvents InitialLimit22 As System.Windows.Forms.CheckBox
+    Friend WithEvents InitialLimit21 As System.Windows.Forms.CheckBox
+    Friend WithEvents InitialLimit13 As System.Windows.Forms.CheckBox
+    Friend WithEvents InitialLimit12 As System.Windows.Forms.CheckBox
+    Friend WithEvents InitialLimit11 As System.Windows.Forms.CheckBox
+    Friend WithEvents InitialCharacterLimitLevel As System.Windows.Forms.TextBox
+    Friend WithEvents InitialCharacterLimitBar As System.Windows.Forms.TrackBar
+End Class

@@ -1,0 +1,57 @@
+Partial Class Form1
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents CommandList As System.Windows.Forms.ListBox
+    Friend WithEvents CommandMenu As System.Windows.Forms.ComboBox
+    Friend WithEvents CommandTargetSelect As System.Windows.Forms.CheckBox
+    Friend WithEvents CommandUnknown As System.Windows.Forms.TextBox
+    Friend WithEvents CommandTargetEnemy As System.Windows.Forms.CheckBox
+    Friend WithEvents CommandTargetRange As System.Windows.Forms.CheckBox
+    Friend WithEvents CommandTargetOneRow As System.Windows.Forms.CheckBox
+    Friend WithEvents CommandTargetToggle As System.Windows.Forms.CheckBox
+    Friend WithEvents CommandTargetMultiple As System.Windows.Forms.CheckBox
+    Friend WithEvents CommandTargetRandom As System.Windows.Forms.CheckBox
+    Friend WithEvents CommandTargetAllRows As System.Windows.Forms.CheckBox
+    Friend WithEvents CommandCameraMultiple As System.Windows.Forms.TextBox
+    Friend WithEvents CommandCameraSingle As System.Windows.Forms.TextBox
+    Friend WithEvents AttackTargetRandom As System.Windows.Forms.CheckBox
+    Friend WithEvents AttackTargetAllRows As System.Windows.Forms.CheckBox
+    Friend WithEvents AttackTargetRange As System.Windows.Forms.CheckBox
+    Friend WithEvents AttackTargetOneRow As System.Windows.Forms.CheckBox
+    Friend WithEvents AttackTargetToggle As System.Windows.Forms.CheckBox
+    Friend WithEvents AttackTargetMultiple As System.Windows.Forms.CheckBox
+    Friend WithEvents AttackTargetEnemies As System.Windows.Forms.CheckBox
+    Friend WithEvents AttackTargetEnable As System.Windows.Forms.CheckBox
+    Friend WithEvents AttackList As System.Windows.Forms.ListBox
+    Friend WithEvents ExitWallMarket As System.Windows.Forms.Button
+    Friend WithEvents MenuStrip1 As System.Windows.Forms.MenuStrip
+    Friend WithEvents FileToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents OpenKERNELBINToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents AboutToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents GroupBox3 As System.Windows.Forms.GroupBox
+    Friend WithEvents ItemTargetRandom As System.Windows.Forms.CheckBox
+    Friend WithEvents ItemTargetAllRows As System.Windows.Forms.CheckBox
+    Friend WithEvents ItemTargetRange As System.Windows.Forms.CheckBox
+    Friend WithEvents ItemTargetOneRow As System.Windows.Forms.CheckBox
+    Friend WithEvents ItemTargetToggle As System.Windows.Forms.CheckBox
+    Friend WithEvents ItemTargetMultiple As System.Windows.Forms.CheckBox
+    Friend WithEvents ItemTargetEnemies As System.Windows.Forms.CheckBox
+    Friend WithEvents ItemTargetEnabled As System.Windows.Forms.CheckBox
+    Friend WithEvents ItemList As System.Windows.Forms.ListBox
+    Friend WithEvents ArmorList As System.Windows.Forms.ListBox
+    Friend WithEvents AccessoryList As System.Windows.Forms.ListBox
+    Friend WithEvents MateriaList As System.Windows.Forms.ListBox
+    Friend WithEvents RadioButtonPC As System.Windows.Forms.RadioButton
+    Friend WithEvents RadioButtonPSX As System.Windows.Forms.RadioButton
+    Friend WithEvents Label6 As System.Windows.Forms.Label
+    Friend WithEvents Label8 As System.Windows.Forms.Label
+    Friend WithEvents BattleTextList As System.Windows.Forms.ListBox
+    Friend WithEvents KeyItemList As System.Windows.Forms.ListBox
+    Friend WithEvents Label9 As System.Windows.Forms.Label
+    Friend WithEvents Label10 As System.Windows.Forms.Label
+    Friend WithEvents Label11 As System.Windows.Forms.Label
+    Friend WithEvents FormLoaded As System.Windows.Forms.CheckBox
+    Friend WithEvents Label5 As System.Windows.Forms.Label
+    Friend WithEvents GroupBox5 As System.Windows.Forms.GroupBox
+    Friend WithEvents AttackElemHoly As System.Windows.Forms.CheckBox
+End Class
