@@ -101,6 +101,14 @@ Partial Public Class Form1
         End If
     End Sub
 
+    ''' <summary>
+    ''' "WeaponMateria3" gives InitialCharacterWeaponMateria3 and "ArmorMateria5" gives
+    ''' InitialCharacterArmorMateria5.
+    ''' </summary>
+    Private Function GetMateriaSlotpicture(ByVal SlotName As String) As PictureBox
+        Return Controls.Find("InitialCharacter" & SlotName, True)(0)
+    End Function
+
     Private Sub InitialCharacterSelectedMateriaAP_Validated(ByVal sender As Object, ByVal e As System.EventArgs) Handles InitialCharacterSelectedMateriaAP.Validated
         ' AP is 24 bits, stored little-endian in the three bytes after the slot's id byte.
         InitialCharData(InitialCharacterNames.SelectedIndex, &H41 + 4 * MateriaSlot.Value) = Val(InitialCharacterSelectedMateriaAP.Text) And &HFF
@@ -157,8 +165,9 @@ Partial Public Class Form1
     End Sub
 
     Private Sub ItemGrid_SelectionChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles ItemGrid.SelectionChanged
-        ' These handlers read SelectedRows(0), so they depend on one grid row always being
-        ' selected.
+        ' These handlers read SelectedRows(0), so they do nothing while no row is selected, as
+        ' when the rows are cleared to open another file.
+        If ItemGrid.SelectedRows.Count = 0 Then Exit Sub
         Dim TempGridRow As DataGridViewRow = ItemGrid.SelectedRows(0)
         ' An item entry keeps the item index in the low 9 bits and the count above them, so item 5
         ' with count 99 is 99 << 9 + 5 = 50693. The empty marker &HFFFF masks to 511, above 319,
@@ -307,6 +316,7 @@ Partial Public Class Form1
     End Sub
 
     Private Sub MateriaGrid_SelectionChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles MateriaGrid.SelectionChanged
+        If MateriaGrid.SelectedRows.Count = 0 Then Exit Sub
         Dim TempGridRow As Object = sender.selectedrows.item(0)
         ' Rows whose id byte is past the list count are skipped, and empty rows (&HFF) are among
         ' them.

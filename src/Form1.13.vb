@@ -6,7 +6,7 @@ Partial Public Class Form1
     ''' offset and the second is the selected list index. The setter handlers below check Focused,
     ''' so these assignments do not write back into the table.
     ''' </summary>
-    Private Sub WeaponList_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub WeaponList_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles WeaponList.SelectedIndexChanged
         ' Until FormLoaded is checked, the controls and the table may not be ready, so a selection
         ' change during setup does nothing.
         If FormLoaded.Checked = False Then Exit Sub
@@ -156,11 +156,11 @@ Partial Public Class Form1
         Label47.Text = "Weapon ID:  " & WeaponList.SelectedIndex
     End Sub
 
-    Private Sub WeaponTarget_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub WeaponTarget_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles WeaponTargetEnable.Click, WeaponTargetEnemies.Click, WeaponTargetMultiple.Click, WeaponTargetToggle.Click, WeaponTargetOneRow.Click, WeaponTargetRange.Click, WeaponTargetAllRows.Click, WeaponTargetRandom.Click
         Weapon(0, WeaponList.SelectedIndex) = SetFlag(Weapon(0, WeaponList.SelectedIndex), sender.accessibledescription, sender.checked)
     End Sub
 
-    Private Sub WeaponDamage_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub WeaponDamage_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles WeaponDamage.SelectedIndexChanged
         ' Focused limits writes to changes made by the user, so the load in the selection handler
         ' cannot overwrite byte 2. Picking the fallback last item leaves the byte unchanged.
         If WeaponDamage.Focused And WeaponDamage.SelectedIndex < WeaponDamage.Items.Count - 1 Then Weapon(2, WeaponList.SelectedIndex) = Val("&H" & WeaponDamage.Items(WeaponDamage.SelectedIndex).ToString.Substring(0, 2))
@@ -209,7 +209,7 @@ Partial Public Class Form1
         Weapon(14 + (Val(sender.accessibledescription) >> 3), WeaponList.SelectedIndex) = SetFlag(Weapon(14 + (Val(sender.accessibledescription) >> 3), WeaponList.SelectedIndex), Val(sender.accessibledescription) And 7, sender.checked)
     End Sub
 
-    Private Sub WeaponElem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles WeaponElemEarth.Click, WeaponElemPoison.Click, WeaponElemGravity.Click, WeaponElemWater.Click, WeaponElemWind.Click, WeaponElemHoly.Click, WeaponElemHealth.Click, WeaponElemCut.Click, WeaponElemHit.Click, WeaponElemPunch.Click, WeaponElemShoot.Click, WeaponElemShout.Click, WeaponElemHidden.Click
+    Private Sub WeaponElem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles WeaponElemFire.Click, WeaponElemIce.Click, WeaponElemBolt.Click, WeaponElemEarth.Click, WeaponElemPoison.Click, WeaponElemGravity.Click, WeaponElemWater.Click, WeaponElemWind.Click, WeaponElemHoly.Click, WeaponElemHealth.Click, WeaponElemCut.Click, WeaponElemHit.Click, WeaponElemPunch.Click, WeaponElemShoot.Click, WeaponElemShout.Click, WeaponElemHidden.Click
         ' The element bit number is counted from byte 16, so numbers 8 to 15 fall in byte 17.
         Weapon(16 + (Val(sender.accessibledescription) >> 3), WeaponList.SelectedIndex) = SetFlag(Weapon(16 + (Val(sender.accessibledescription) >> 3), WeaponList.SelectedIndex), Val(sender.accessibledescription) And 7, sender.checked)
     End Sub

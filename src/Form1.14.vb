@@ -30,30 +30,31 @@ Partial Public Class Form1
     End Sub
 
     Private Sub WeaponSoundHit_Validated(ByVal sender As System.Object, _
-        ByVal e As System.EventArgs)
+        ByVal e As System.EventArgs) Handles WeaponSoundHit.Validated
         ' The text is read as hex. "1F" stores 31, and Val stops at the first character that isn't
         ' hex, so "1G" stores 1.
         Weapon(36, WeaponList.SelectedIndex) = Val("&H" & WeaponSoundHit.Text)
     End Sub
 
     Private Sub WeaponSoundCritical_Validated(ByVal sender As System.Object, _
-        ByVal e As System.EventArgs)
+        ByVal e As System.EventArgs) Handles WeaponSoundCritical.Validated
         Weapon(37, WeaponList.SelectedIndex) = _
             Val("&H" & WeaponSoundCritical.Text)
     End Sub
 
     Private Sub WeaponSoundMiss_Validated(ByVal sender As System.Object, _
-        ByVal e As System.EventArgs)
+        ByVal e As System.EventArgs) Handles WeaponSoundMiss.Validated
         Weapon(38, WeaponList.SelectedIndex) = Val("&H" & WeaponSoundMiss.Text)
     End Sub
 
     Private Sub WeaponAttackTex_Validated(ByVal sender As System.Object, _
-        ByVal e As System.EventArgs)
+        ByVal e As System.EventArgs) Handles WeaponAttackTex.Validated
         Weapon(39, WeaponList.SelectedIndex) = Val("&H" & WeaponAttackTex.Text)
     End Sub
 
     Private Sub WeaponProp_Click(ByVal sender As System.Object, _
-        ByVal e As System.EventArgs)
+        ByVal e As System.EventArgs) _
+        Handles WeaponPropMP.Click, WeaponProp0002.Click, WeaponPropUnused1.Click, WeaponPropUnused2.Click, WeaponPropDrain.Click, WeaponPropDrainMP.Click, WeaponPropBBeam.Click, WeaponPropIgnoreStat.Click, WeaponPropMiss.Click, WeaponPropReflect.Click, WeaponPropDefIgnore.Click, WeaponPropNoReTarget.Click, WeaponPropUnused3.Click, WeaponPropCritical.Click, WeaponPropUnused4.Click, WeaponPropUnused5.Click
 
         ' AccessibleDescription packs the byte and the bit. The value shifted right by 3 picks the
         ' byte after 40, and the value masked with 7 picks the bit. For example, 10 gives byte 41,
@@ -66,7 +67,7 @@ Partial Public Class Form1
                     Not sender.checked)
     End Sub
 
-    Private Sub WeaponUse_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub WeaponUse_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles WeaponSellable.Click, WeaponUseBattle.Click, WeaponUseItem.Click
         ' Passes the inverse of Checked, as WeaponProp_Click does.
         Weapon(42, WeaponList.SelectedIndex) = _
             SetFlag(Weapon(42, WeaponList.SelectedIndex), _
@@ -273,7 +274,7 @@ Partial Public Class Form1
         Label66.Text = "Armor ID:  " & ArmorList.SelectedIndex
     End Sub
 
-    Private Sub ArmorElemDef_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ArmorElemDef_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ArmorElemDefAbsorb.Click, ArmorElemDefNullify.Click, ArmorElemDefHalve.Click, ArmorElemDefNone.Click
 
         ' The radio button's AccessibleDescription is the stored value itself: 0, 1, 2 or 255.
         Armor(1, ArmorList.SelectedIndex) = Val(sender.accessibledescription)
@@ -284,11 +285,11 @@ Partial Public Class Form1
         Armor(2, ArmorList.SelectedIndex) = Val(ArmorDefense.Text)
     End Sub
 
-    Private Sub ArmorMDefense_Validated(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ArmorMDefense_Validated(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ArmorMDefense.Validated
         Armor(3, ArmorList.SelectedIndex) = Val(ArmorMDefense.Text)
     End Sub
 
-    Private Sub ArmorDefenseMiss_Validated(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ArmorDefenseMiss_Validated(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ArmorDefenseMiss.Validated
         Armor(4, ArmorList.SelectedIndex) = Val(ArmorDefenseMiss.Text)
     End Sub
 
@@ -336,7 +337,7 @@ Partial Public Class Form1
                ArmorList.SelectedIndex) = Val(sender.accessibledescription)
     End Sub
 
-    Private Sub ArmorMateriaGrowth_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ArmorMateriaGrowth_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ArmorMateriaGrowth.SelectedIndexChanged
         ' The focus guard stops the fill code's assignment from being written back.
         If Not ArmorMateriaGrowth.Focused Then
             Exit Sub
@@ -345,7 +346,8 @@ Partial Public Class Form1
     End Sub
 
     Private Sub ArmorEquip_Click(ByVal sender As System.Object, _
-        ByVal e As System.EventArgs)
+        ByVal e As System.EventArgs) _
+        Handles ArmorEquipCloud.Click, ArmorEquipBarret.Click, ArmorEquipTifa.Click, ArmorEquipAeris.Click, ArmorEquipRed.Click, ArmorEquipYuffie.Click, ArmorEquipCait.Click, ArmorEquipVincent.Click, ArmorEquipCid.Click, ArmorEquipYoungCloud.Click, ArmorEquipSephiroth.Click
 
         ' Unlike ArmorUse_Click, this passes Checked directly, because the equip bits are set when
         ' the character may wear the item.
@@ -395,7 +397,7 @@ Partial Public Class Form1
         Armor(28 + Val(sender.name.chars(sender.name.length - 1)), ArmorList.SelectedIndex) = Val(sender.text)
     End Sub
 
-    Private Sub ArmorUse_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ArmorUse_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ArmorUseItem.Click, ArmorUseBattle.Click, ArmorUseShops.Click
         Armor(32, ArmorList.SelectedIndex) = _
             SetFlag(Armor(32, ArmorList.SelectedIndex), _
                     Val(sender.accessibledescription), Not sender.checked)

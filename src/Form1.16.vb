@@ -227,7 +227,7 @@ Partial Public Class Form1
         End If
     End Sub
 
-    Private Sub BattleText_KeyUp(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub BattleText_KeyUp(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles BattleText.KeyUp
         ' Only Enter commits the edited text back into the list item. Other keys change the text
         ' box alone, so leaving without Enter drops the edit.
         If (e.KeyCode = Keys.Enter) AndAlso BattleTextList.SelectedIndex >= 0 Then
@@ -264,7 +264,7 @@ Partial Public Class Form1
         End If
     End Sub
 
-    Private Sub KeyItemDesc_KeyUp(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub KeyItemDesc_KeyUp(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles KeyItemDesc.KeyUp
         ' Enter writes the description into the selected list item, the same way as key item
         ' names.
         If (e.KeyCode = Keys.Enter) AndAlso KeyItemList.SelectedIndex >= 0 Then
@@ -321,7 +321,7 @@ Partial Public Class Form1
         Evoke_Raw_Form()
     End Sub
 
-    Private Sub OpenRawForm(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub OpenRawForm(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles WeaponList.DoubleClick
         Evoke_Raw_Form()
     End Sub
 #End Region

@@ -15,26 +15,26 @@ Partial Class Form1
     Friend WithEvents WeaponTargetMultiple As CheckBox
     Friend WithEvents WeaponTargetEnemies As CheckBox
     Friend WithEvents WeaponTargetEnable As CheckBox
-    Friend WithEvents TextBox2 As TextBox
-    Friend WithEvents ComboBox1 As ComboBox
-    Friend WithEvents ComboBox2 As ComboBox
+    Friend WithEvents WeaponAttackTex As TextBox
+    Friend WithEvents WeaponDamage As ComboBox
+    Friend WithEvents ArmorMateriaGrowth As ComboBox
     Friend WithEvents ComboBox3 As ComboBox
     Friend WithEvents ComboBox4 As ComboBox
-    Friend WithEvents CheckBox17 As CheckBox
-    Friend WithEvents CheckBox18 As CheckBox
-    Friend WithEvents CheckBox19 As CheckBox
-    Friend WithEvents CheckBox20 As CheckBox
-    Friend WithEvents CheckBox21 As CheckBox
-    Friend WithEvents CheckBox22 As CheckBox
-    Friend WithEvents CheckBox23 As CheckBox
-    Friend WithEvents CheckBox24 As CheckBox
-    Friend WithEvents CheckBox25 As CheckBox
-    Friend WithEvents CheckBox26 As CheckBox
-    Friend WithEvents CheckBox27 As CheckBox
-    Friend WithEvents TextBox3 As TextBox
-    Friend WithEvents Label42 As Label
+    Friend WithEvents ArmorEquipCloud As CheckBox
+    Friend WithEvents ArmorEquipBarret As CheckBox
+    Friend WithEvents ArmorEquipTifa As CheckBox
+    Friend WithEvents ArmorEquipAeris As CheckBox
+    Friend WithEvents ArmorEquipRed As CheckBox
+    Friend WithEvents ArmorEquipYuffie As CheckBox
+    Friend WithEvents ArmorEquipCait As CheckBox
+    Friend WithEvents ArmorEquipVincent As CheckBox
+    Friend WithEvents ArmorEquipCid As CheckBox
+    Friend WithEvents ArmorEquipYoungCloud As CheckBox
+    Friend WithEvents ArmorEquipSephiroth As CheckBox
+    Friend WithEvents ArmorMDefense As TextBox
+    Friend WithEvents Label66 As Label
     Friend WithEvents Label43 As Label
-    Friend WithEvents TextBox4 As TextBox
+    Friend WithEvents ArmorDefenseMiss As TextBox
     Friend WithEvents Label44 As Label
     Friend WithEvents TextBox5 As TextBox
     Friend WithEvents Label45 As Label
@@ -50,28 +50,28 @@ Partial Class Form1
     Friend WithEvents PictureBox7 As PictureBox
     Friend WithEvents PictureBox8 As PictureBox
     Friend WithEvents GroupBox14 As GroupBox
-    Friend WithEvents CheckBox28 As CheckBox
-    Friend WithEvents CheckBox29 As CheckBox
-    Friend WithEvents CheckBox30 As CheckBox
-    Friend WithEvents CheckBox31 As CheckBox
-    Friend WithEvents CheckBox32 As CheckBox
-    Friend WithEvents CheckBox65 As CheckBox
-    Friend WithEvents CheckBox66 As CheckBox
-    Friend WithEvents CheckBox67 As CheckBox
-    Friend WithEvents CheckBox68 As CheckBox
-    Friend WithEvents CheckBox69 As CheckBox
-    Friend WithEvents CheckBox70 As CheckBox
-    Friend WithEvents CheckBox71 As CheckBox
-    Friend WithEvents CheckBox72 As CheckBox
-    Friend WithEvents CheckBox73 As CheckBox
-    Friend WithEvents CheckBox74 As CheckBox
-    Friend WithEvents CheckBox75 As CheckBox
+    Friend WithEvents WeaponPropMP As CheckBox
+    Friend WithEvents WeaponProp0002 As CheckBox
+    Friend WithEvents WeaponPropUnused1 As CheckBox
+    Friend WithEvents WeaponPropUnused2 As CheckBox
+    Friend WithEvents WeaponPropDrain As CheckBox
+    Friend WithEvents WeaponPropDrainMP As CheckBox
+    Friend WithEvents WeaponPropBBeam As CheckBox
+    Friend WithEvents WeaponPropIgnoreStat As CheckBox
+    Friend WithEvents WeaponPropMiss As CheckBox
+    Friend WithEvents WeaponPropReflect As CheckBox
+    Friend WithEvents WeaponPropDefIgnore As CheckBox
+    Friend WithEvents WeaponPropNoReTarget As CheckBox
+    Friend WithEvents WeaponPropUnused3 As CheckBox
+    Friend WithEvents WeaponPropCritical As CheckBox
+    Friend WithEvents WeaponPropUnused4 As CheckBox
+    Friend WithEvents WeaponPropUnused5 As CheckBox
     Friend WithEvents Label46 As Label
     Friend WithEvents ListBox1 As ListBox
     Friend WithEvents GroupBox15 As GroupBox
-    Friend WithEvents CheckBox76 As CheckBox
-    Friend WithEvents CheckBox77 As CheckBox
-    Friend WithEvents CheckBox78 As CheckBox
+    Friend WithEvents ArmorUseItem As CheckBox
+    Friend WithEvents ArmorUseBattle As CheckBox
+    Friend WithEvents ArmorUseShops As CheckBox
     Friend WithEvents CheckBox79 As CheckBox
     Friend WithEvents CheckBox80 As CheckBox
     Friend WithEvents CheckBox81 As CheckBox

@@ -12,6 +12,86 @@ Partial Public Class Form1
             Next
         Next
     End Sub 'Fills all Materia data into Every Materia
+    Private Sub Load_Command(ByVal KERNEL0 As String)
+        Load_Table(Command, 0)
+    End Sub
+    Private Sub Load_Attack(ByVal KERNEL1 As String)
+        Load_Table(Attack, 1)
+    End Sub
+    Private Sub Load_Item(ByVal KERNEL4 As String)
+        Load_Table(Item, 4)
+    End Sub
+    Private Sub Load_Weapon(ByVal KERNEL5 As String)
+        Load_Table(Weapon, 5)
+    End Sub
+    Private Sub Load_Armor(ByVal KERNEL6 As String)
+        Load_Table(Armor, 6)
+    End Sub
+    Private Sub Load_Accessory(ByVal KERNEL7 As String)
+        Load_Table(Accessory, 7)
+    End Sub
+    ''' <summary>
+    ''' Fills a table from its unpacked piece, record after record, as Load_Materia does; the
+    ''' reverse of CreateFlatkernelfile.
+    ''' </summary>
+    Private Sub Load_Table(ByRef KernelTable(,) As Byte, ByVal Piece As Byte)
+        For i As Integer = 0 To KernelTable.Length - 1
+            KernelTable(i Mod KernelTable.GetLength(0), i \ KernelTable.GetLength(0)) = OpenKernelpieces(Piece)(i)
+        Next
+    End Sub
+    ''' <summary>
+    ''' Reads the 27 pieces of KERNELLOC, each a compressed length, an uncompressed length and a
+    ''' type (two bytes each, low byte first) followed by its gzip data, or takes them from the
+    ''' piece files KERNEL.BIN0 to KERNEL.BIN26 when the user asks to. With "2"c the texts, pieces
+    ''' 9 to 26, come from kernel2.bin. Then fills the names and descriptions and their lists.
+    ''' </summary>
+    Private Sub Open_KERNEL(ByVal KernelType As Char)
+        Dim KernelData() As Byte = My.Computer.FileSystem.ReadAllBytes(KERNELLOC)
+        Dim fpos As Integer = 0 : Dim i As Byte
+        For i = 0 To 26
+            Dim PieceLength As Integer = KernelData(fpos) + KernelData(fpos + 1) * 256
+            Dim Temppiece(PieceLength - 1) As Byte
+            Array.Copy(KernelData, fpos + 6, Temppiece, 0, PieceLength)
+            Kernelpieces(i) = Temppiece
+            OpenKernelpieces(i) = GUnZip(Temppiece)
+            fpos += 6 + PieceLength
+        Next
+        With My.Computer.FileSystem
+            Dim PiecesExist As Boolean = True
+            For i = 0 To 26
+                PiecesExist = PiecesExist And .FileExists(KERNELLOC & Trim(Str(i)))
+            Next
+            If PiecesExist Then
+                DeleteKERNELBINPiecesToolStripMenuItem.Enabled = True
+                If DeleteKernel2binPiecesToolStripMenuItem.Enabled = True Then DeleteKERNELBINAndKernel2binPiecesToolStripMenuItem.Enabled = True
+                If MsgBox("KERNEL.BIN file pieces exist. Load from pieces?", MsgBoxStyle.YesNo, "KERNEL.BIN pieces found") = MsgBoxResult.Yes Then
+                    For i = 0 To 26
+                        OpenKernelpieces(i) = .ReadAllBytes(KERNELLOC & Trim(Str(i)))
+                    Next
+                End If
+            End If
+        End With
+        If KernelType = "2"c Then SeparateKernel2()
+
+        Load_Command_Names(KERNELLOC & "17")
+        Load_Command_Desc(KERNELLOC & "9")
+        Load_Attack_Names(KERNELLOC & "18")
+        Load_Attack_Desc(KERNELLOC & "10")
+        Load_Item_Names(KERNELLOC & "19")
+        Load_Item_Desc(KERNELLOC & "11")
+        Load_Weapon_Names(KERNELLOC & "20")
+        Load_Weapon_Desc(KERNELLOC & "12")
+        Load_Armor_Names(KERNELLOC & "21")
+        Load_Armor_Desc(KERNELLOC & "13")
+        Load_Accessory_Names(KERNELLOC & "22")
+        Load_Accessory_Desc(KERNELLOC & "14")
+        Load_Materia_Names(KERNELLOC & "23")
+        Load_Materia_Desc(KERNELLOC & "15")
+        Load_KeyItem_Desc(KERNELLOC & "16")
+        Load_KeyItem_Name(KERNELLOC & "24")
+        Load_Battle_Text(KERNELLOC & "25")
+        Load_Summon_Attack_Names(KERNELLOC & "26")
+    End Sub
     Private Sub SeparateKernel2()
         Dim i As Byte
         ' Inserts "2" before the last four characters of the path, for example KERNEL.BIN becomes
@@ -42,8 +122,10 @@ Partial Public Class Form1
                 ' 00 gives 10000, and the compressed data starts at offset 4.
                 Dim PieceLength As UInteger = CompressedData(3) * 16777216UI + CompressedData(2) * 65536 + CompressedData(1) * 256 + CompressedData(0)
                 Dim pieceheaderpassthrough(PieceLength - 1) As Byte
-                ' Sized at twice the compressed length. UnLZS shrinks it to the decoded size.
-                Dim DecompressedPieceBlock(PieceLength * 2) As Byte
+                ' Sized at nine times the compressed length, more than LZS can expand to (a flag
+                ' byte and eight two-byte references give 144 bytes from 17). UnLZS shrinks it to
+                ' the decoded size.
+                Dim DecompressedPieceBlock(PieceLength * 9) As Byte
                 For i3 As UInteger = 0 To PieceLength - 1
                     pieceheaderpassthrough(i3) = CompressedData(i3 + 4)
                 Next

@@ -462,6 +462,20 @@ Partial Public Class Form1
         Return Source
     End Function
     ''' <summary>
+    ''' zlib's compress2, from the machine's zlib: deflates source into dest behind a two-byte header
+    ''' and before a four-byte Adler-32, sets destLen to the length written and returns 0 when it
+    ''' worked.
+    ''' </summary>
+    Private Declare Function GZip Lib "libz.so.1" Alias "compress2" (ByVal dest() As Byte, ByRef destLen As ULong, ByVal source() As Byte, ByVal sourceLen As ULong, ByVal level As Integer) As Integer
+
+    Private Function GUnZip(ByVal CompressedData() As Byte) As Byte()
+        Using UnZip As New IO.Compression.GZipStream(New IO.MemoryStream(CompressedData), IO.Compression.CompressionMode.Decompress), Unpacked As New IO.MemoryStream
+            UnZip.CopyTo(Unpacked)
+            Return Unpacked.ToArray
+        End Using
+    End Function
+
+    ''' <summary>
     ''' This returns a gzip file: a ten-byte header, the deflate data, the CRC-32 and the input
     ''' length. It returns Nothing, after showing a message, when compression fails or the output is
     ''' larger than the input.

@@ -224,10 +224,10 @@ Partial Public Class Form1
 
                 If buffSz > 0 Then
                     ReDim Preserve tmp(tmp.Length + 1)
-                    ' The expression reduces to Abs(18 - lastOff), since buffOff cancels out; a
-                    ' match at lastOff 500 gives 482 (&H1E2), stored as low byte &HE2 with the &H1
-                    ' going into the next byte.
-                    bitpool = Math.Abs(CType((finishFrame - buffOff) - lastOff, Short) - ((finishFrame - buffOff) - 18))
+                    ' The match start less 18, kept to 12 bits, as UnLZS reads it back; a match at
+                    ' lastOff 500 gives 482 (&H1E2), stored as low byte &HE2 with the &H1 going into
+                    ' the next byte, and one at lastOff 4 gives &HFF2.
+                    bitpool = (lastOff - 18) And &HFFF
                     tmp(tmp.Length - 2) = bitpool And &HFF
                     ' The second byte carries bits 8-11 of bitpool in its top nibble and the match
                     ' length minus 3 in its low nibble, so lengths run from 3 to 18; e.g. length 7
@@ -264,8 +264,8 @@ Partial Public Class Form1
         Ident(2) = Code2.Length >> 16 And &HFF
         Ident(3) = Code2.Length >> 24 And &HFF
         ' Inserting "2" four characters from the end turns "KERNEL.BIN" into "KERNEL2.BIN"; the
-        ' read-only flag is cleared first or the write would throw.
-        SetAttr(KERNELLOC.Insert(KERNELLOC.Length - 4, "2"), GetAttr(KERNELLOC.Insert(KERNELLOC.Length - 4, "2")) And Not FileAttribute.ReadOnly)
+        ' read-only flag of an existing file is cleared first or the write would throw.
+        If My.Computer.FileSystem.FileExists(KERNELLOC.Insert(KERNELLOC.Length - 4, "2")) Then SetAttr(KERNELLOC.Insert(KERNELLOC.Length - 4, "2"), GetAttr(KERNELLOC.Insert(KERNELLOC.Length - 4, "2")) And Not FileAttribute.ReadOnly)
         ' The first write replaces the file with the 4-byte little-endian compressed length; the
         ' second appends the compressed blocks after it.
         My.Computer.FileSystem.WriteAllBytes(KERNELLOC.Insert(KERNELLOC.Length - 4, "2"), Ident, False)
@@ -287,8 +287,8 @@ Partial Public Class Form1
         Dim i, j As Short
         Dim best_match_len As Byte = 0
 
-        'iterate over the allowable starts
-        For j = startbuffer - 1 To Math.Max(0, startbuffer - 4096) Step -1
+        'iterate over the allowable starts, at most 4095 bytes back, the farthest UnLZS reaches
+        For j = startbuffer - 1 To Math.Max(0, startbuffer - 4095) Step -1
             'check if the first thress match
             If (buffer(j) = buffer(startbuffer) And _
                 buffer(j + 1) = buffer(startbuffer + 1) And _
@@ -334,7 +334,7 @@ Partial Public Class Form1
         Form2.Location = formPoint
         Form2.Show()
     End Sub
-    Private Sub List_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles CommandList.KeyPress, AttackList.KeyPress, ItemList.KeyPress, ArmorList.KeyPress, AccessoryList.KeyPress, MateriaList.KeyPress
+    Private Sub List_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles CommandList.KeyPress, AttackList.KeyPress, ItemList.KeyPress, WeaponList.KeyPress, ArmorList.KeyPress, AccessoryList.KeyPress, MateriaList.KeyPress
         ' Chr(13) is the Enter key.
         If e.KeyChar = Chr(13) Then
             Evoke_Raw_Form()

@@ -33,7 +33,7 @@ Partial Public Class Form1
 
             If RadioButtonPSX.Checked Then    'For PSX kernel.bin 
                 ProgressBar1.Visible = True
-                ProgressBar1.Maximum = 1680
+                ProgressBar1.Value = 0 : ProgressBar1.Maximum = 1680
                 .WriteAllBytes(Me.KERNELLOC + "9", Me.CreateKernelDescFile(Me.CommandDesc), False)
                 .WriteAllBytes(Me.KERNELLOC + "10", Me.CreateKernelDescFile(Me.AttackDesc), False)
                 .WriteAllBytes(Me.KERNELLOC + "11", Me.CreateKernelDescFile(Me.ItemDesc), False)
@@ -210,8 +210,8 @@ Partial Public Class Form1
     End Sub
 
     Private Sub CommandTarget_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CommandTargetAllRows.Click, CommandTargetEnemy.Click, CommandTargetMultiple.Click, CommandTargetOneRow.Click, CommandTargetRandom.Click, CommandTargetRange.Click, CommandTargetSelect.Click, CommandTargetToggle.Click
-        ' Each target checkbox's AccessibleDescription must hold its bit value (1, 2, 4 ... 128),
-        ' matching the masks used when loading. A wrong value sets the wrong bit.
+        ' Each target checkbox's AccessibleDescription must hold its bit number (0 to 7), matching
+        ' the masks used when loading: bit 2 is mask 4. A wrong value sets the wrong bit.
         Me.Command(1, CommandList.SelectedIndex) = Me.SetFlag(Me.Command(1, CommandList.SelectedIndex), CByte(Val(sender.AccessibleDescription)), CBool(sender.Checked))
     End Sub
 
