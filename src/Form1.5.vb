@@ -598,7 +598,7 @@ Partial Public Class Form1
             TempInitKernel(&H728 + (i * 4) + 3) = (InitialMateria(i) >> 24) And &HFF
             ProgressBar1.Update()
         Next
-        For i3 = &H8B8 To &HB27
+        For i3 = &HA48 To &HB27
             TempInitKernel(i3) = &HFF : ProgressBar1.Update()
         Next
         ' Val gives 0 for text that is not numeric. The masks keep only the low 32 bits of larger

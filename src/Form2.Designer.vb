@@ -32,7 +32,7 @@ Partial Class Form2
         '
         'Form2
         '
-        Me.ClientSize = New System.Drawing.Size(260, 110)
+        Me.ClientSize = New System.Drawing.Size(300, 110)
         Me.Controls.Add(Me.RawData)
         Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.SizableToolWindow
         Me.Name = "Form2"
