@@ -47,10 +47,10 @@ Partial Public Class Form1
             StartingMateria.Items.Clear()
             StartingMateria.Items.AddRange(MateriaNames)
             For i As Short = 0 To 199
-                ' A row is filled only when the low nine bits are below 96, which also requires
-                ' bit 8 to be clear. The low byte alone picks the name and the rest of the value
-                ' fills column 1. For example, &H312 gives index &H12 (18) and 3.
-                If (InitialMateria(i) And &H1FF) < 96 Then
+                ' A row is filled only when the low byte, the materia id, is below 96. The low byte
+                ' picks the name and the rest of the value fills column 1. For example, &H312 gives
+                ' index &H12 (18) and 3.
+                If (InitialMateria(i) And &HFF) < 96 Then
                     MateriaGrid.Rows(i).Cells(0).Value = StartingMateria.Items.Item(InitialMateria(i) And &HFF)
                     MateriaGrid.Rows(i).Cells(1).Value = InitialMateria(i) >> 8
                 End If

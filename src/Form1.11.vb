@@ -199,7 +199,7 @@ Partial Public Class Form1
         Dim TempGridRow As DataGridViewRow = ItemGrid.Rows(TempGridIndex)
         TempGridRow.Cells(0).Value = StartingItem.Items(StartingItem.SelectedIndex)
         TempGridRow.Cells(1).Value = StartingItemCount.Value
-        TempGridRow.Selected = True
+        ItemGrid.CurrentCell = TempGridRow.Cells(0)
         ' The grid is scrolled so the new row is on screen, up to 14 rows below the top.
         ItemGrid.FirstDisplayedScrollingRowIndex = System.Math.Max(TempGridIndex - 14, 0)
     End Sub
@@ -220,7 +220,7 @@ Partial Public Class Form1
             ' Selecting the row raises SelectionChanged, which loads that entry's count into the
             ' count picker.
             If (InitialItems(TempGridIndex) And &H1FF) = StartingItem.SelectedIndex Then
-                ItemGrid.Rows(TempGridIndex).Selected = True
+                ItemGrid.CurrentCell = ItemGrid.Rows(TempGridIndex).Cells(0)
                 Exit Sub
             End If
             TempGridIndex += 1S
@@ -242,7 +242,7 @@ Partial Public Class Form1
         Dim TempGridIndex As Short = TempGridRow.Index
         Do Until TempGridIndex < 0
             If InitialItems(TempGridIndex) <> &HFFFF Then
-                ItemGrid.Rows(TempGridIndex).Selected = True
+                ItemGrid.CurrentCell = ItemGrid.Rows(TempGridIndex).Cells(0)
                 Exit Do
             End If
             TempGridIndex -= 1S
@@ -282,7 +282,7 @@ Partial Public Class Form1
         Else
             If StartingMateriaAP.Value < StartingMateriaAP.Maximum Then
                 ' AP goes above the id byte: id 3 with 500 AP becomes 500 << 8 + 3 = 128003.
-                InitialMateria(TempMateriaGridIndex) += StartingMateriaAP.Value << 8
+                InitialMateria(TempMateriaGridIndex) += CUInt(StartingMateriaAP.Value) << 8
                 TempGridRow1.Cells(1).Value = InitialMateria(TempMateriaGridIndex) >> 8
             ElseIf StartingMateriaAP.Value = StartingMateriaAP.Maximum Then
                 ' Adding &HFFFFFF00 to the bare id sets every AP bit, so id 3 becomes &HFFFFFF03,
@@ -291,7 +291,7 @@ Partial Public Class Form1
                 TempGridRow1.Cells(1).Value = "Mastered"
             End If
         End If
-        MateriaGrid.Rows(TempMateriaGridIndex).Selected = True
+        MateriaGrid.CurrentCell = MateriaGrid.Rows(TempMateriaGridIndex).Cells(0)
         MateriaGrid.FirstDisplayedScrollingRowIndex = System.Math.Max(TempMateriaGridIndex - 14, 0)
     End Sub
 

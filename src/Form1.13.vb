@@ -197,10 +197,11 @@ Partial Public Class Form1
 
     Private Sub WeaponModel_Validated(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles WeaponModel.Validated
         ' The text must have at least six characters, or Substring throws
-        ' ArgumentOutOfRangeException. Non-hex pairs give 0 through Val.
-        Weapon(9, WeaponList.SelectedIndex) = CByte(Val("&H" & WeaponModel.Text.Substring(0, 2)))
+        ' ArgumentOutOfRangeException. Non-hex pairs give 0 through Val. As shown, the first pair
+        ' is byte 11 and the last byte 9.
+        Weapon(9, WeaponList.SelectedIndex) = CByte(Val("&H" & WeaponModel.Text.Substring(4, 2)))
         Weapon(10, WeaponList.SelectedIndex) = CByte(Val("&H" & WeaponModel.Text.Substring(2, 2)))
-        Weapon(11, WeaponList.SelectedIndex) = CByte(Val("&H" & WeaponModel.Text.Substring(4, 2)))
+        Weapon(11, WeaponList.SelectedIndex) = CByte(Val("&H" & WeaponModel.Text.Substring(0, 2)))
     End Sub
 
     Private Sub WeaponEquip_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles WeaponEquipCloud.Click, WeaponEquipBarret.Click, WeaponEquipTifa.Click, WeaponEquipAeris.Click, WeaponEquipRed.Click, WeaponEquipYuffie.Click, WeaponEquipCait.Click, WeaponEquipVincent.Click, WeaponEquipCid.Click, WeaponEquipYoungCloud.Click, WeaponEquipSephiroth.Click

@@ -206,9 +206,9 @@ Partial Public Class Form1
 
     Private Function FF7CharacterNames(ByVal NameArray(,) As Byte, ByVal NameIndex As Byte) As String
         FF7CharacterNames = ""
-        ' Each row holds the name in columns &H10 to &H1C, up to 13 bytes. A full-length name
-        ' needs no &HFF, and a leading &HFF gives an empty string.
-        For x As Byte = &H10 To &H1C
+        ' Each row holds the name in columns &H10 to &H1B, up to 12 bytes; the weapon follows at
+        ' &H1C. A full-length name needs no &HFF, and a leading &HFF gives an empty string.
+        For x As Byte = &H10 To &H1B
             If NameArray(NameIndex, x) = &HFF Then
                 Exit For
             Else

@@ -15,19 +15,23 @@ Public Module Harness
     End Function
 
     ''' <summary>
-    ''' Answers the next modal window (file dialog, message box) once it is open, as a user would:
-    ''' types text (unless Nothing) into the box that has the focus, then clicks the button named
-    ''' button. Call it before the action that opens the window. (Not SendKeys: without a window
-    ''' manager Mono finds no active window to send keys to, and they are lost.)
+    ''' Answers the next modal windows (file dialog, message box) in turn once each is open, as a
+    ''' user would: steps are pairs of the text to type (or Nothing) into the box that has the
+    ''' focus and the caption of the button to click. Call it before the action that opens them.
+    ''' (Not SendKeys: without a window manager Mono finds no active window to send keys to.)
     ''' </summary>
-    Public Sub AnswerNextModal(text As String, button As String)
+    Public Sub AnswerModals(ParamArray steps() As String)
+        Dim answered As New HashSet(Of Form), index = 0
         Dim timer As New Timer With {.Interval = 100}
         AddHandler timer.Tick,
             Sub()
-                Dim modal = Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(f) f.Modal AndAlso f.Visible)
+                Dim modal = Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(f) f.Modal AndAlso f.Visible AndAlso Not answered.Contains(f))
                 If modal Is Nothing Then Exit Sub
-                timer.Dispose()
-                If text IsNot Nothing Then modal.ActiveControl.Text = text
+                answered.Add(modal)
+                If steps(index) IsNot Nothing Then modal.ActiveControl.Text = steps(index)
+                Dim button = steps(index + 1)
+                index += 2
+                If index >= steps.Length Then timer.Dispose()
                 Descendants(modal).OfType(Of Button).First(Function(b) b.Text.Replace("&", "") = button).PerformClick()
             End Sub
         timer.Start()
@@ -38,10 +42,11 @@ Public Module Harness
     End Function
 
     ''' <summary>
-    ''' Shows My.Forms.Form1, as the program starts, and answers its start-up file dialog with kernel.
+    ''' Shows My.Forms.Form1, as the program starts, and answers its start-up file dialog with
+    ''' kernel, then any further questions with moreAnswers (as AnswerModals takes them).
     ''' </summary>
-    Public Function Start(kernel As String) As Global.WallMarket.Form1
-        AnswerNextModal(kernel, "Open")
+    Public Function Start(kernel As String, ParamArray moreAnswers() As String) As Global.WallMarket.Form1
+        AnswerModals({kernel, "Open"}.Concat(moreAnswers).ToArray())
         Dim form = Global.WallMarket.My.MyProject.Forms.Form1
         form.Show()
         Application.DoEvents()
@@ -59,10 +64,13 @@ Public Module Harness
         Application.DoEvents()
     End Sub
 
-    ''' <summary>Selects the tab page holding control, then gives it the focus.</summary>
+    ''' <summary>Selects every tab page that holds control, then gives it the focus.</summary>
     Public Sub FocusOn(control As Control)
-        Dim page = TryCast(control.Parent, TabPage)
-        If page IsNot Nothing Then DirectCast(page.Parent, TabControl).SelectedTab = page
+        Dim parent = control.Parent
+        Do While parent IsNot Nothing
+            If TypeOf parent Is TabPage Then DirectCast(parent.Parent, TabControl).SelectedTab = DirectCast(parent, TabPage)
+            parent = parent.Parent
+        Loop
         control.Focus()
         Application.DoEvents()
     End Sub

@@ -31,39 +31,6 @@ Public Class KernelWriteTests
         Return CType(form.GetType().GetMethod(name, BindingFlags.Instance Or BindingFlags.NonPublic, Nothing, {argType.MakeByRefType()}, Nothing).Invoke(form, {arg}), Byte())
     End Function
 
-    ' Answers modal windows in order, each (text or Nothing, button), as Harness.AnswerNextModal does for one.
-    Private Shared Sub AnswerModals(ParamArray steps() As String)
-        Dim answered As New HashSet(Of Form), index = 0
-        Dim timer As New Timer With {.Interval = 100}
-        AddHandler timer.Tick,
-            Sub()
-                Dim modal = Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(f) f.Modal AndAlso f.Visible AndAlso Not answered.Contains(f))
-                If modal Is Nothing Then Exit Sub
-                answered.Add(modal)
-                If steps(index) IsNot Nothing Then modal.ActiveControl.Text = steps(index)
-                Dim button = steps(index + 1)
-                index += 2
-                If index >= steps.Length Then timer.Dispose()
-                All(modal).OfType(Of Button).First(Function(b) b.Text.Replace("&", "") = button).PerformClick()
-            End Sub
-        timer.Start()
-    End Sub
-
-    Private Shared Function All(parent As Control) As IEnumerable(Of Control)
-        Return parent.Controls.Cast(Of Control).SelectMany(Function(c) All(c).Concat({c}))
-    End Function
-
-    ' Harness.Start, answering "Yes" to "Load from pieces?".
-    Private Shared Function StartFromPieces(kernel As String) As Global.WallMarket.Form1
-        AnswerModals(kernel, "Open", Nothing, "Yes")
-        Dim form = Global.WallMarket.My.MyProject.Forms.Form1
-        form.Show()
-        Application.DoEvents()
-        Assert.Equal(kernel, form.KERNELLOC)
-        Assert.True(form.FormLoaded.Checked)
-        Return form
-    End Function
-
     <Fact>
     Public Sub CreateKernelBinWritesEveryEditAndKeepsTheRest()
         Dim kernel = Harness.NewSample()
@@ -150,7 +117,7 @@ Public Class KernelWriteTests
             File.WriteAllBytes(kernel & "5", weapon)
             Harness.CloseAll()
 
-            form = StartFromPieces(kernel)
+            form = Harness.Start(kernel, Nothing, "Yes")
             Assert.Equal(CByte(201), form.Weapon(2, 9))
             Assert.Equal(CByte(99), form.Weapon(3, 2))
             Assert.Equal("Sword 5", form.WeaponList.Items(5))
