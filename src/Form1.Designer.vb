@@ -968,7 +968,6 @@ Partial Class Form1
         Me.TabControl1.Controls.Add(Me.SummonTab)
         Me.TabControl1.Location = New Point(0, 27)
         Me.TabControl1.Name = "TabControl1"
-        Me.TabControl1.SelectedIndex = 0
         Me.TabControl1.Size = New Size(1180, 742)
         Me.CommandTab.Controls.Add(Me.CommandList)
         Me.CommandTab.Controls.Add(Me.Label27)
@@ -976,7 +975,6 @@ Partial Class Form1
         Me.CommandTab.Controls.Add(Me.GroupBox22)
         Me.CommandTab.Controls.Add(Me.GroupBox23)
         Me.CommandTab.Name = "CommandTab"
-        Me.CommandTab.Padding = New Padding(3)
         Me.CommandTab.Text = "Command"
         Me.CommandTab.UseVisualStyleBackColor = True
         Me.CommandList.IntegralHeight = False
@@ -1091,7 +1089,6 @@ Partial Class Form1
         Me.AttackTab.Controls.Add(Me.GroupBox11)
         Me.AttackTab.Controls.Add(Me.GroupBox10)
         Me.AttackTab.Name = "AttackTab"
-        Me.AttackTab.Padding = New Padding(3)
         Me.AttackTab.Text = "Attack"
         Me.AttackTab.UseVisualStyleBackColor = True
         Me.AttackList.IntegralHeight = False
@@ -1710,7 +1707,6 @@ Partial Class Form1
         Me.ItemTab.Controls.Add(Me.GroupBox12)
         Me.ItemTab.Controls.Add(Me.GroupBox13)
         Me.ItemTab.Name = "ItemTab"
-        Me.ItemTab.Padding = New Padding(3)
         Me.ItemTab.Text = "Item"
         Me.ItemTab.UseVisualStyleBackColor = True
         Me.ItemList.IntegralHeight = False
@@ -2295,7 +2291,6 @@ Partial Class Form1
         Me.WeaponTab.Controls.Add(Me.GroupBox32)
         Me.WeaponTab.Controls.Add(Me.GroupBox14)
         Me.WeaponTab.Name = "WeaponTab"
-        Me.WeaponTab.Padding = New Padding(3)
         Me.WeaponTab.Text = "Weapon"
         Me.WeaponTab.UseVisualStyleBackColor = True
         Me.WeaponList.IntegralHeight = False
@@ -2908,7 +2903,6 @@ Partial Class Form1
         Me.ArmorTab.Controls.Add(Me.GroupBox8)
         Me.ArmorTab.Controls.Add(Me.GroupBox36)
         Me.ArmorTab.Name = "ArmorTab"
-        Me.ArmorTab.Padding = New Padding(3)
         Me.ArmorTab.Text = "Armor"
         Me.ArmorTab.UseVisualStyleBackColor = True
         Me.ArmorList.IntegralHeight = False
@@ -3347,7 +3341,6 @@ Partial Class Form1
         Me.AccessoryTab.Controls.Add(Me.GroupBox39)
         Me.AccessoryTab.Controls.Add(Me.GroupBox17)
         Me.AccessoryTab.Name = "AccessoryTab"
-        Me.AccessoryTab.Padding = New Padding(3)
         Me.AccessoryTab.Text = "Accessory"
         Me.AccessoryTab.UseVisualStyleBackColor = True
         Me.AccessoryList.IntegralHeight = False
@@ -3835,7 +3828,6 @@ Partial Class Form1
         Me.MateriaTab.Controls.Add(Me.GroupBox42)
         Me.MateriaTab.Controls.Add(Me.GroupBox18)
         Me.MateriaTab.Name = "MateriaTab"
-        Me.MateriaTab.Padding = New Padding(3)
         Me.MateriaTab.Text = "Materia"
         Me.MateriaTab.UseVisualStyleBackColor = True
         Me.MateriaList.IntegralHeight = False
@@ -4193,18 +4185,15 @@ Partial Class Form1
         Me.MateriaStatusBerserk.Text = "Berserk"
         Me.InitialDataTab.Controls.Add(Me.InitialDataTabs)
         Me.InitialDataTab.Name = "InitialDataTab"
-        Me.InitialDataTab.Padding = New Padding(3)
         Me.InitialDataTab.Text = "Initial data"
         Me.InitialDataTab.UseVisualStyleBackColor = True
         Me.InitialDataTabs.Controls.Add(Me.Characters)
         Me.InitialDataTabs.Controls.Add(Me.PartyData)
         Me.InitialDataTabs.Dock = DockStyle.Fill
         Me.InitialDataTabs.Name = "InitialDataTabs"
-        Me.InitialDataTabs.SelectedIndex = 0
         Me.Characters.Controls.Add(Me.InitialCharacterNames)
         Me.Characters.Controls.Add(Me.CharacterPanel)
         Me.Characters.Name = "Characters"
-        Me.Characters.Padding = New Padding(3)
         Me.Characters.Text = "Characters"
         Me.Characters.UseVisualStyleBackColor = True
         Me.InitialCharacterNames.IntegralHeight = False
@@ -4841,7 +4830,6 @@ Partial Class Form1
         Me.PartyData.Controls.Add(Me.GroupBox47)
         Me.PartyData.Controls.Add(Me.GroupBox48)
         Me.PartyData.Name = "PartyData"
-        Me.PartyData.Padding = New Padding(3)
         Me.PartyData.Text = "Party data"
         Me.PartyData.UseVisualStyleBackColor = True
         Me.GroupBox46.Controls.Add(Me.Label223)
@@ -4998,7 +4986,6 @@ Partial Class Form1
         Me.KeyItemTab.Controls.Add(Me.KeyItemDesc)
         Me.KeyItemTab.Controls.Add(Me.Label231)
         Me.KeyItemTab.Name = "KeyItemTab"
-        Me.KeyItemTab.Padding = New Padding(3)
         Me.KeyItemTab.Text = "Key items"
         Me.KeyItemTab.UseVisualStyleBackColor = True
         Me.Label229.AutoSize = True
@@ -5028,7 +5015,6 @@ Partial Class Form1
         Me.BattleTextTab.Controls.Add(Me.BattleText)
         Me.BattleTextTab.Controls.Add(Me.Label232)
         Me.BattleTextTab.Name = "BattleTextTab"
-        Me.BattleTextTab.Padding = New Padding(3)
         Me.BattleTextTab.Text = "Battle text"
         Me.BattleTextTab.UseVisualStyleBackColor = True
         Me.BattleTextList.IntegralHeight = False
@@ -5045,7 +5031,6 @@ Partial Class Form1
         Me.SummonTab.Controls.Add(Me.SummonAttackName)
         Me.SummonTab.Controls.Add(Me.Label233)
         Me.SummonTab.Name = "SummonTab"
-        Me.SummonTab.Padding = New Padding(3)
         Me.SummonTab.Text = "Summon attack names"
         Me.SummonTab.UseVisualStyleBackColor = True
         Me.SummonAttackNamesList.IntegralHeight = False
