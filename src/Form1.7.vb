@@ -510,6 +510,7 @@ Partial Public Class Form1
         TabControl1.Select()
         ' Set last so RadioButtonPSX_CheckedChanged ignores the check changes made while loading.
         FormLoaded.Checked = True
+        Show_Selected_Entries()
     End Sub
     Private Sub ReloadToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ReloadToolStripMenuItem.Click
         With My.Computer.FileSystem
@@ -545,6 +546,8 @@ Partial Public Class Form1
             Load_Armor(KERNELLOC & "6")
             Load_Accessory(KERNELLOC & "7")
             Load_Materia(KERNELLOC & "8")
+            Load_Initial_Data(KERNELLOC & "3")
+            Show_Selected_Entries()
 
         End With
     End Sub
@@ -585,6 +588,22 @@ Partial Public Class Form1
         Load_Accessory(KERNELLOC & "7")
         Load_Materia(KERNELLOC & "8")
         Load_Initial_Data(KERNELLOC & "3")
+        Show_Selected_Entries()
+    End Sub
+
+    ''' <summary>
+    ''' Shows the loaded values of the entry selected on each tab, as picking it would: the lists
+    ''' select their entries while the tables are still empty or hold the previous file.
+    ''' </summary>
+    Private Sub Show_Selected_Entries()
+        CommandList_SelectedIndexChanged(Nothing, Nothing)
+        AttackList_SelectedIndexChanged(Nothing, Nothing)
+        ItemList_SelectedIndexChanged(Nothing, Nothing)
+        WeaponList_SelectedIndexChanged(Nothing, Nothing)
+        ArmorList_SelectedIndexChanged(Nothing, Nothing)
+        AccessoryList_SelectedIndexChanged(Nothing, Nothing)
+        MateriaList_SelectedIndexChanged(Nothing, Nothing)
+        KeyItemList_SelectedIndexChanged(Nothing, Nothing)
     End Sub
 
     Private Sub RadioButtonPSX_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RadioButtonPSX.CheckedChanged

@@ -82,4 +82,25 @@ Public Class OpenKernelTests
         Assert.Equal(CStr(materia(1) * 256 + materia(0)), form.MateriaAPLevel2.Text)
     End Sub
 
+    ' Right after start-up the selected entries show the file's values, and File > Reload brings
+    ' the file's values back over edits, the new-game data included.
+    <Fact>
+    Public Sub SelectedEntriesShowTheFileAndReloadBringsItBack()
+        Dim form = Harness.Start(Harness.NewSample())
+        Dim command = SampleKernel.SampleKernel.Section(0)
+        Dim camera = (command(5) * 256 + command(4)).ToString("X4")
+        Dim gil = BitConverter.ToUInt32(SampleKernel.SampleKernel.Section(3), &HB28).ToString()
+        Assert.Equal(camera, form.CommandCameraSingle.Text)
+        Assert.Equal(gil, form.InitialGilCount.Text)
+
+        Harness.Edit(form.CommandCameraSingle, "12AB")
+        Harness.Edit(form.InitialGilCount, "5")
+        form.ReloadToolStripMenuItem.PerformClick()
+        Application.DoEvents()
+
+        Assert.Equal(camera, form.CommandCameraSingle.Text)
+        Assert.Equal({command(4), command(5)}, {form.Command(4, 0), form.Command(5, 0)})
+        Assert.Equal(gil, form.InitialGilCount.Text)
+    End Sub
+
 End Class
