@@ -466,8 +466,9 @@ Partial Public Class Form1
     Private Sub CreateKERNELBINToolStripMenuItem_Click(ByVal sender As System.Object, _
         ByVal e As System.EventArgs) Handles CreateKERNELBINToolStripMenuItem.Click
 
-        ' Commits any edit still pending in the focused control before the data is read back.
-        Validate()
+        ' Moving the focus to the tab control validates the focused box, so an edit still pending
+        ' there is committed before the data is read back. (Mono does not implement Validate.)
+        TabControl1.Select()
 
         Dim KernelData(&HFFFF) As Byte : Dim i As Byte
         ' fileoffset is a UShort, so the packed archive must stay under 64 KB, the same size as
@@ -518,6 +519,11 @@ Partial Public Class Form1
                 ' Kernelpieces already holds for them is written out.
                 If (RadioButtonPSX.Checked = True) Or (RadioButtonPC.Checked = True And i < 9) Then _
                     Kernelpieces(i) = GZipData(OpenKernelpieces(i), 0)
+                ' GZipData gives Nothing for a piece that it refuses: nothing is written then.
+                If Kernelpieces(i) Is Nothing OrElse Kernelpieces(i).Length = 0 Then
+                    MsgBox("An Unknown error occurred when creating the KERNEL.BIN." & vbCrLf & "Creation aborted.", MsgBoxStyle.Critical)
+                    GoTo GiveBackForm
+                End If
                 ' Each piece gets a 6-byte header. The first two bytes are the compressed length,
                 ' low byte first.
                 KernelData(fileoffset) = Kernelpieces(i).Length And &HFF
@@ -531,10 +537,6 @@ Partial Public Class Form1
                 KernelData(fileoffset + 4) = Math.Min(9, i) And &HFF
                 KernelData(fileoffset + 5) = Math.Min(9, i) >> 8
                 Kernelpieces(i).CopyTo(KernelData, fileoffset + 6)
-                If Kernelpieces(i).Length = 0 Then
-                    MsgBox("An Unknown error occurred when creating the KERNEL.BIN." & vbCrLf & "Creation aborted.", MsgBoxStyle.Critical)
-                    Exit Sub
-                End If
                 ProgressBar1.Maximum += Kernelpieces(i).Length : fileoffset += 6 + Kernelpieces(i).Length : ProgressBar1.Update()
             Next i
             ' Keeps two zero bytes after the last piece.
@@ -556,6 +558,7 @@ Partial Public Class Form1
             End If
         End With
 
+GiveBackForm:
         TabControl1.Visible = True : RadioButtonPC.Enabled = True : RadioButtonPSX.Enabled = True
         ExitWallMarket.Enabled = True : FileToolStripMenuItem.Enabled = True
         AboutToolStripMenuItem.Enabled = True

@@ -95,6 +95,52 @@ Public Class KernelWriteTests
         End Try
     End Sub
 
+    ' A value typed into a box and not yet left is written too.
+    <Fact>
+    Public Sub CreateKernelBinWritesTheEditStillInTheFocusedBox()
+        Dim kernel = Harness.NewSample()
+        Try
+            Dim form = Harness.Start(kernel)
+            Harness.FocusOn(form.CommandUnknown)
+            form.CommandUnknown.Text = "4321"
+            form.CreateKERNELBINToolStripMenuItem.PerformClick()
+            Application.DoEvents()
+            Assert.Equal({&H21, &H43}, ReadKernel(kernel)(0).Skip(2).Take(2).Select(Function(b) CInt(b)))
+        Finally
+            Harness.CloseAll()
+        End Try
+    End Sub
+
+    ' When gzip refuses a section (64 bytes 00 to 3F do not shrink), nothing is written and the
+    ' form is given back as it was.
+    <Fact>
+    Public Sub CreateKernelBinKeepsTheFileAndTheFormWhenGzipRefusesASection()
+        Dim kernel = Harness.NewSample()
+        Dim data = File.ReadAllBytes(kernel), start = 0
+        start += 6 + data(start) + data(start + 1) * 256
+        start += 6 + data(start) + data(start + 1) * 256
+        Dim packed As New MemoryStream
+        Using zip As New Compression.GZipStream(packed, Compression.CompressionMode.Compress, True)
+            zip.Write(Enumerable.Range(0, 64).Select(Function(b) CByte(b)).ToArray(), 0, 64)
+        End Using
+        Dim header() As Byte = {CByte(packed.Length And &HFF), CByte(packed.Length >> 8), 64, 0, 2, 0}
+        File.WriteAllBytes(kernel, data.Take(start).Concat(header).Concat(packed.ToArray()).Concat(data.Skip(start + 6 + data(start) + data(start + 1) * 256)).ToArray())
+        Try
+            Dim form = Harness.Start(kernel)
+            Dim before = File.ReadAllBytes(kernel)
+            Harness.AnswerModals(Nothing, "OK", Nothing, "OK")
+            form.CreateKERNELBINToolStripMenuItem.PerformClick()
+            Application.DoEvents()
+            Assert.Equal(before, File.ReadAllBytes(kernel))
+            Assert.True(form.TabControl1.Visible)
+            Assert.False(form.ProgressBar1.Visible)
+            Assert.True(form.FileToolStripMenuItem.Enabled And form.AboutToolStripMenuItem.Enabled And form.ExitWallMarket.Enabled)
+            Assert.True(form.RadioButtonPSX.Enabled And form.RadioButtonPC.Enabled And form.WithText.Enabled)
+        Finally
+            Harness.CloseAll()
+        End Try
+    End Sub
+
     <Fact>
     Public Sub PiecesAreWrittenReadBackAndDeleted()
         Dim kernel = Harness.NewSample()
