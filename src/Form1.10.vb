@@ -208,25 +208,27 @@ Partial Public Class Form1
         InitialCharacterNames.Items.Item(InitialCharacterNames.SelectedIndex) = InitialCharacterName.Text
     End Sub
     Private Sub InitialCharacterWeapon_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles InitialCharacterWeapon.SelectedIndexChanged
-        If sender.selectedindex >= (sender.items.count - 1) Then Exit Sub
-        Dim pctMateria As New PictureBox
-        For i As Byte = 0 To 7
-            ' A positive slot value is the MateriaLinks image for that slot. Zero means no slot,
-            ' and a negative value shows image 5.
-            If Weapon(28 + i, InitialCharacterWeapon.SelectedIndex) > 0 Then
-                pctMateria = GetMateriaSlotpicture("WeaponMateria" & Trim(Str(i + 1)))
-                pctMateria.BorderStyle = BorderStyle.None
-                pctMateria.BackgroundImage = MateriaLinks.Images(Weapon(28 + i, InitialCharacterWeapon.SelectedIndex))
-            ElseIf Weapon(28 + i, InitialCharacterWeapon.SelectedIndex) = 0 Then
-                pctMateria = GetMateriaSlotpicture("WeaponMateria" & Trim(Str(i + 1)))
-                pctMateria.BorderStyle = BorderStyle.Fixed3D
-                pctMateria.BackgroundImage = Nothing
-            Else
-                pctMateria = GetMateriaSlotpicture("WeaponMateria" & Trim(Str(i + 1)))
-                pctMateria.BorderStyle = BorderStyle.Fixed3D
-                pctMateria.BackgroundImage = MateriaLinks.Images(5)
-            End If
-        Next
+        ' NONE, the last entry, has no slots to show; it is still stored below.
+        If sender.selectedindex < (sender.items.count - 1) Then
+            Dim pctMateria As New PictureBox
+            For i As Byte = 0 To 7
+                ' A positive slot value is the MateriaLinks image for that slot. Zero means no slot,
+                ' and a negative value shows image 5.
+                If Weapon(28 + i, InitialCharacterWeapon.SelectedIndex) > 0 Then
+                    pctMateria = GetMateriaSlotpicture("WeaponMateria" & Trim(Str(i + 1)))
+                    pctMateria.BorderStyle = BorderStyle.None
+                    pctMateria.BackgroundImage = MateriaLinks.Images(Weapon(28 + i, InitialCharacterWeapon.SelectedIndex))
+                ElseIf Weapon(28 + i, InitialCharacterWeapon.SelectedIndex) = 0 Then
+                    pctMateria = GetMateriaSlotpicture("WeaponMateria" & Trim(Str(i + 1)))
+                    pctMateria.BorderStyle = BorderStyle.Fixed3D
+                    pctMateria.BackgroundImage = Nothing
+                Else
+                    pctMateria = GetMateriaSlotpicture("WeaponMateria" & Trim(Str(i + 1)))
+                    pctMateria.BorderStyle = BorderStyle.Fixed3D
+                    pctMateria.BackgroundImage = MateriaLinks.Images(5)
+                End If
+            Next
+        End If
         ' The slot pictures refresh on every change, but the data is written only for a change the
         ' user made.
         If Not sender.focused Then Exit Sub
@@ -237,25 +239,27 @@ Partial Public Class Form1
         End If
     End Sub
     Private Sub InitialCharacterArmor_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles InitialCharacterArmor.SelectedIndexChanged
-        If sender.selectedindex >= (sender.items.count - 1) Then Exit Sub
-        Dim pctMateria As New PictureBox
-        For i As Byte = 0 To 7
-            ' Armor values 1 to 7 pick a link image and 0 means no slot. Any other value shows
-            ' image 5.
-            If Armor(9 + i, InitialCharacterArmor.SelectedIndex) > 0 And Armor(9 + i, InitialCharacterArmor.SelectedIndex) < 8 Then
-                pctMateria = GetMateriaSlotpicture("ArmorMateria" & Trim(Str(i + 1)))
-                pctMateria.BorderStyle = BorderStyle.None
-                pctMateria.BackgroundImage = MateriaLinks.Images(Armor(9 + i, InitialCharacterArmor.SelectedIndex))
-            ElseIf Armor(9 + i, InitialCharacterArmor.SelectedIndex) = 0 Then
-                pctMateria = GetMateriaSlotpicture("ArmorMateria" & Trim(Str(i + 1)))
-                pctMateria.BorderStyle = BorderStyle.Fixed3D
-                pctMateria.BackgroundImage = Nothing
-            Else
-                pctMateria = GetMateriaSlotpicture("ArmorMateria" & Trim(Str(i + 1)))
-                pctMateria.BorderStyle = BorderStyle.Fixed3D
-                pctMateria.BackgroundImage = MateriaLinks.Images(5)
-            End If
-        Next
+        ' NONE, the last entry, has no slots to show; it is still stored below.
+        If sender.selectedindex < (sender.items.count - 1) Then
+            Dim pctMateria As New PictureBox
+            For i As Byte = 0 To 7
+                ' Armor values 1 to 7 pick a link image and 0 means no slot. Any other value shows
+                ' image 5.
+                If Armor(9 + i, InitialCharacterArmor.SelectedIndex) > 0 And Armor(9 + i, InitialCharacterArmor.SelectedIndex) < 8 Then
+                    pctMateria = GetMateriaSlotpicture("ArmorMateria" & Trim(Str(i + 1)))
+                    pctMateria.BorderStyle = BorderStyle.None
+                    pctMateria.BackgroundImage = MateriaLinks.Images(Armor(9 + i, InitialCharacterArmor.SelectedIndex))
+                ElseIf Armor(9 + i, InitialCharacterArmor.SelectedIndex) = 0 Then
+                    pctMateria = GetMateriaSlotpicture("ArmorMateria" & Trim(Str(i + 1)))
+                    pctMateria.BorderStyle = BorderStyle.Fixed3D
+                    pctMateria.BackgroundImage = Nothing
+                Else
+                    pctMateria = GetMateriaSlotpicture("ArmorMateria" & Trim(Str(i + 1)))
+                    pctMateria.BorderStyle = BorderStyle.Fixed3D
+                    pctMateria.BackgroundImage = MateriaLinks.Images(5)
+                End If
+            Next
+        End If
         If Not sender.focused Then Exit Sub
         If InitialCharacterArmor.SelectedIndex < InitialCharacterArmor.Items.Count - 1 Then
             InitialCharData(InitialCharacterNames.SelectedIndex, 29) = InitialCharacterArmor.SelectedIndex

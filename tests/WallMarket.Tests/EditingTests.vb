@@ -409,6 +409,24 @@ Public Class EditingTests
         End Try
     End Sub
 
+    ' NONE, the last entry of a character's weapon and armor, stores &HFF and shows again.
+    <Fact>
+    Public Sub InitialWeaponAndArmorNoneStoresFF()
+        Dim form = Harness.Start(Harness.NewSample())
+        Try
+            OpenInitialData(form)
+            Pick(form.InitialCharacterNames, 1)
+            Pick(form.InitialCharacterWeapon, form.InitialCharacterWeapon.Items.Count - 1)
+            Pick(form.InitialCharacterArmor, form.InitialCharacterArmor.Items.Count - 1)
+            Assert.Equal({&HFF, &HFF}, {CInt(form.InitialCharData(1, 28)), CInt(form.InitialCharData(1, 29))})
+            Revisit(form.InitialCharacterNames, 1)
+            Assert.Equal(form.InitialCharacterWeapon.Items.Count - 1, form.InitialCharacterWeapon.SelectedIndex)
+            Assert.Equal(form.InitialCharacterArmor.Items.Count - 1, form.InitialCharacterArmor.SelectedIndex)
+        Finally
+            Harness.CloseAll()
+        End Try
+    End Sub
+
     ' A decimal box takes digits and Backspace only, and clamps to the maximum in its
     ' AccessibleDescription before the value is stored.
     <Fact>
