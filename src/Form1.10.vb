@@ -208,7 +208,7 @@ Partial Public Class Form1
         InitialCharacterNames.Items.Item(InitialCharacterNames.SelectedIndex) = InitialCharacterName.Text
     End Sub
     Private Sub InitialCharacterWeapon_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles InitialCharacterWeapon.SelectedIndexChanged
-        ' NONE, the last entry, has no slots to show; it is still stored below.
+        ' NONE, the last entry, has no slots: its pictures show empty. It is still stored below.
         If sender.selectedindex < (sender.items.count - 1) Then
             Dim pctMateria As New PictureBox
             For i As Byte = 0 To 7
@@ -228,6 +228,11 @@ Partial Public Class Form1
                     pctMateria.BackgroundImage = MateriaLinks.Images(5)
                 End If
             Next
+        Else
+            For i As Byte = 1 To 8
+                GetMateriaSlotpicture("WeaponMateria" & i).BorderStyle = BorderStyle.Fixed3D
+                GetMateriaSlotpicture("WeaponMateria" & i).BackgroundImage = Nothing
+            Next
         End If
         ' The slot pictures refresh on every change, but the data is written only for a change the
         ' user made.
@@ -239,7 +244,7 @@ Partial Public Class Form1
         End If
     End Sub
     Private Sub InitialCharacterArmor_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles InitialCharacterArmor.SelectedIndexChanged
-        ' NONE, the last entry, has no slots to show; it is still stored below.
+        ' NONE, the last entry, has no slots: its pictures show empty. It is still stored below.
         If sender.selectedindex < (sender.items.count - 1) Then
             Dim pctMateria As New PictureBox
             For i As Byte = 0 To 7
@@ -258,6 +263,11 @@ Partial Public Class Form1
                     pctMateria.BorderStyle = BorderStyle.Fixed3D
                     pctMateria.BackgroundImage = MateriaLinks.Images(5)
                 End If
+            Next
+        Else
+            For i As Byte = 1 To 8
+                GetMateriaSlotpicture("ArmorMateria" & i).BorderStyle = BorderStyle.Fixed3D
+                GetMateriaSlotpicture("ArmorMateria" & i).BackgroundImage = Nothing
             Next
         End If
         If Not sender.focused Then Exit Sub

@@ -318,9 +318,9 @@ Partial Public Class Form1
     Private Sub MateriaGrid_SelectionChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles MateriaGrid.SelectionChanged
         If MateriaGrid.SelectedRows.Count = 0 Then Exit Sub
         Dim TempGridRow As Object = sender.selectedrows.item(0)
-        ' Rows whose id byte is past the list count are skipped, and empty rows (&HFF) are among
-        ' them.
-        If (InitialMateria(TempGridRow.index) And &HFFUI) > MateriaList.Items.Count Then Exit Sub
+        ' Rows whose id byte is not below the list count are skipped, and empty rows (&HFF) are
+        ' among them.
+        If (InitialMateria(TempGridRow.index) And &HFFUI) >= MateriaList.Items.Count Then Exit Sub
         StartingMateria.SelectedIndex = InitialMateria(TempGridRow.index) And &HFFUI
         ' All AP bits set (&HFFFFFF), or a disabled AP picker, both show as the picker maximum.
         If InitialMateria(TempGridRow.Index) >> 8 < &HFFFFFF And StartingMateriaAP.Enabled Then

@@ -145,7 +145,7 @@ Partial Public Class Form1
                 MateriaEffectLuk.Text = ""
                 MateriaEffectDex.Text = ""
                 MateriaEffectMHP.Text = "-10%"
-                MateriaEffectMMP.Text = "-10%"
+                MateriaEffectMMP.Text = "+10%"
             Case 16
                 MateriaEffectSTR.Text = ""
                 MateriaEffectVit.Text = ""

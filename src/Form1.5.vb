@@ -401,7 +401,7 @@ Partial Public Class Form1
             Next
             n = count
             ' get last block (if n > Remaining bytes)
-            If CompressedFileData.Length < position + n Then
+            If CompressedFileData.Length <= position + n Then
                 n = CompressedFileData.Length - position - 1
             End If
             ' CompressedData holds the flag byte plus n following bytes, which is n + 1 in all.

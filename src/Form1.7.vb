@@ -617,10 +617,8 @@ Partial Public Class Form1
         CreateKERNELBINAndKernel2binPiecesToolStripMenuItem.Enabled = False
         WithText.Enabled = True
 
-        ' The selected indices are held in Byte, so each list needs a selection from 0 to 255 when
-        ' the layout is switched.
-        Dim commandpos, attackpos, itempos, materiapos, KeyItemPos, BattleTextPos As Byte
-        Dim weaponpos, armorpos, accessorypos, attackdmgpos As Byte
+        Dim commandpos, attackpos, itempos, materiapos, KeyItemPos, BattleTextPos As Short
+        Dim weaponpos, armorpos, accessorypos, attackdmgpos As Short
 
         commandpos = CommandList.SelectedIndex
         attackpos = AttackList.SelectedIndex
@@ -667,8 +665,8 @@ Partial Public Class Form1
         CreateKernel2binPiecesToolStripMenuItem.Enabled = True
         CreateKERNELBINAndKernel2binPiecesToolStripMenuItem.Enabled = True
         WithText.Enabled = False
-        Dim commandpos, attackpos, itempos, materiapos, KeyItemPos, BattleTextPos As Byte
-        Dim weaponpos, armorpos, accessorypos, attackdmgpos As Byte
+        Dim commandpos, attackpos, itempos, materiapos, KeyItemPos, BattleTextPos As Short
+        Dim weaponpos, armorpos, accessorypos, attackdmgpos As Short
         Dim [lib] As String
 
         commandpos = CommandList.SelectedIndex

@@ -433,7 +433,7 @@ Partial Public Class Form1
         Attack(17, AttackList.SelectedIndex) = (AttackStatusToggle.Checked And 1) << 7 Or (AttackStatusCure.Checked And 1) << 6 Or Val(AttackStatusChance.Text)
     End Sub
     Private Sub AttackEffectMod_Validated(ByVal sender As Object, ByVal e As System.EventArgs) Handles AttackEffectMod.Validated
-        Attack(19, AttackList.SelectedIndex) = AttackEffectMod.Text
+        Attack(19, AttackList.SelectedIndex) = Val(AttackEffectMod.Text)
     End Sub
     ''' <summary>
     ''' AccessibleDescription holds the flag number 0 to 31. For example, 13 selects byte 20 + (13

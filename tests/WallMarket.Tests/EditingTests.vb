@@ -419,6 +419,10 @@ Public Class EditingTests
             Pick(form.InitialCharacterWeapon, form.InitialCharacterWeapon.Items.Count - 1)
             Pick(form.InitialCharacterArmor, form.InitialCharacterArmor.Items.Count - 1)
             Assert.Equal({&HFF, &HFF}, {CInt(form.InitialCharData(1, 28)), CInt(form.InitialCharData(1, 29))})
+            For i = 1 To 8        ' no slots: none shows the old weapon's or armor's
+                Assert.Null(form.GroupBox21.Controls("InitialCharacterWeaponMateria" & i).BackgroundImage)
+                Assert.Null(form.GroupBox21.Controls("InitialCharacterArmorMateria" & i).BackgroundImage)
+            Next
             Revisit(form.InitialCharacterNames, 1)
             Assert.Equal(form.InitialCharacterWeapon.Items.Count - 1, form.InitialCharacterWeapon.SelectedIndex)
             Assert.Equal(form.InitialCharacterArmor.Items.Count - 1, form.InitialCharacterArmor.SelectedIndex)
@@ -448,6 +452,9 @@ Public Class EditingTests
             Harness.Edit(form.AttackStatusChance, "99")
             Assert.Equal("63", form.AttackStatusChance.Text)
             Assert.Equal(flags Or 63, CInt(form.Attack(17, 10)))
+            ' Pasted text passes no key filter; its leading digits count.
+            Harness.Edit(form.AttackEffectMod, "12a")
+            Assert.Equal(12, CInt(form.Attack(19, 10)))
 
             Pick(form.ArmorList, 5)
             Harness.Edit(form.ArmorDefense, "300")

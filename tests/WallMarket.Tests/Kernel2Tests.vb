@@ -46,9 +46,11 @@ Public Class Kernel2Tests
             Harness.CloseAll()
 
             form = Harness.Start(kernel)
+            form.BattleTextList.SelectedIndex = -1        ' a list with no entry selected stays so
             form.RadioButtonPC.Checked = True
             Application.DoEvents()
             Assert.True(form.RadioButtonPC.Enabled)
+            Assert.Equal(-1, form.BattleTextList.SelectedIndex)
             Dim battle = SampleTexts(form, 25, 128) : battle(12) = "The wall opens!"
             Assert.Equal(battle, Items(form.BattleTextList))
             Dim keyItems = SampleTexts(form, 24, 64) : keyItems(7) = "Silver key"
@@ -63,6 +65,8 @@ Public Class Kernel2Tests
             Assert.Equal(SampleTexts(form, 10, 256), form.AttackDesc)
             Assert.Equal(SampleTexts(form, 11, 128), form.ItemDesc)
             Assert.Equal(SampleTexts(form, 15, 96), form.MateriaDesc)
+            form.RadioButtonPSX.Checked = True
+            Assert.Equal(-1, form.BattleTextList.SelectedIndex)
         Finally
             Harness.CloseAll()
         End Try
@@ -131,6 +135,10 @@ Public Class Kernel2Tests
             For i = 0 To stream.Length - 1
                 Assert.True(stream(i) = unpacked(i), $"byte {i}: {unpacked(i)}, expected {stream(i)}")
             Next
+            ' Another packer's last block, one byte short: its flag names eight literals, seven are there.
+            args = {New Byte() {&HFF, 1, 2, 3, 4, 5, 6, 7}, New Byte(80) {}}
+            form.GetType().GetMethod("UnLZS", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(form, args)
+            Assert.Equal(New Byte() {1, 2, 3, 4, 5, 6, 7}, CType(args(1), Byte()))
         Finally
             Harness.CloseAll()
         End Try
