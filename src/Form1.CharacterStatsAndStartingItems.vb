@@ -71,15 +71,15 @@ Partial Public Class Form1
         ' picked, and -1 And &HFF gives 255, so that entry stores &HFF as the empty-slot id. Any
         ' other pick stores its own index.
         InitialCharData(InitialCharacterNames.SelectedIndex, &H40 + 4 * MateriaSlot.Value) = System.Math.Max(InitialCharacterSelectedMateria.SelectedIndex, (InitialCharacterSelectedMateria.SelectedIndex = InitialCharacterSelectedMateria.Items.Count - 1) And &HFF)
-        Dim SSP As String
+        Dim SlotName As String
         ' Slots 0 to 7 are weapon slots and 8 to 15 are armor slots, while the picture names are
         ' 1-based, so slot 9 maps to ArmorMateria2.
         If MateriaSlot.Value > 7 Then
-            SSP = "ArmorMateria" & Trim(Str(MateriaSlot.Value + 1 - 8))
+            SlotName = "ArmorMateria" & Trim(Str(MateriaSlot.Value + 1 - 8))
         Else
-            SSP = "WeaponMateria" & Trim(Str(MateriaSlot.Value + 1))
+            SlotName = "WeaponMateria" & Trim(Str(MateriaSlot.Value + 1))
         End If
-        Dim TempMatPic As PictureBox = GetMateriaSlotpicture(SSP)
+        Dim TempMatPic As PictureBox = GetMateriaSlotpicture(SlotName)
         If InitialCharData(InitialCharacterNames.SelectedIndex, &H40 + MateriaSlot.Value * 4) <> &HFF Then
             ' The icon is chosen from the low nibble of the materia's &HD entry.
             Select Case Materia(&HD, InitialCharData(InitialCharacterNames.SelectedIndex, &H40 + MateriaSlot.Value * 4)) And &HF
@@ -268,27 +268,25 @@ Partial Public Class Form1
             Do Until TempMateriaGridIndex > 199
                 If InitialMateria(TempMateriaGridIndex) = &HFFFFFFFFUI Then Exit Do
                 If TempMateriaGridIndex = 199 Then Exit Sub
-                TempMateriaGridIndex += 1US
+                TempMateriaGridIndex += 1
             Loop
         End If
-        Dim TempGridRow As New DataGridViewRow
-        TempGridRow.CreateCells(MateriaGrid)
         InitialMateria(TempMateriaGridIndex) = StartingMateria.SelectedIndex
-        Dim TempGridRow1 As DataGridViewRow = MateriaGrid.Rows(TempMateriaGridIndex)
-        TempGridRow1.Cells(0).Value = StartingMateria.Items(InitialMateria(TempMateriaGridIndex) And &HFF)
+        Dim TempGridRow As DataGridViewRow = MateriaGrid.Rows(TempMateriaGridIndex)
+        TempGridRow.Cells(0).Value = StartingMateria.Items(InitialMateria(TempMateriaGridIndex) And &HFF)
         ' With the AP picker disabled, the AP bits stay zero, but the cell still shows Mastered.
         If Not StartingMateriaAP.Enabled Then
-            TempGridRow1.Cells(1).Value = "Mastered"
+            TempGridRow.Cells(1).Value = "Mastered"
         Else
             If StartingMateriaAP.Value < StartingMateriaAP.Maximum Then
                 ' AP goes above the id byte: id 3 with 500 AP becomes 500 << 8 + 3 = 128003.
                 InitialMateria(TempMateriaGridIndex) += CUInt(StartingMateriaAP.Value) << 8
-                TempGridRow1.Cells(1).Value = InitialMateria(TempMateriaGridIndex) >> 8
+                TempGridRow.Cells(1).Value = InitialMateria(TempMateriaGridIndex) >> 8
             ElseIf StartingMateriaAP.Value = StartingMateriaAP.Maximum Then
                 ' Adding &HFFFFFF00 to the bare id sets every AP bit, so id 3 becomes &HFFFFFF03,
                 ' which is read back as mastered.
                 InitialMateria(TempMateriaGridIndex) += &HFFFFFF00UI
-                TempGridRow1.Cells(1).Value = "Mastered"
+                TempGridRow.Cells(1).Value = "Mastered"
             End If
         End If
         MateriaGrid.CurrentCell = MateriaGrid.Rows(TempMateriaGridIndex).Cells(0)
@@ -296,11 +294,11 @@ Partial Public Class Form1
     End Sub
 
     Private Sub RemoveStartingMateria_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles RemoveStartingMateria.Click
-        Dim TempGridRow1 As DataGridViewRow = MateriaGrid.SelectedRows(0)
-        If TempGridRow1.Index < 0 Then Exit Sub
-        InitialMateria(TempGridRow1.Index) = &HFFFFFFFFUI
-        TempGridRow1.Cells(0).Value = ""
-        TempGridRow1.Cells(1).Value = ""
+        Dim TempGridRow As DataGridViewRow = MateriaGrid.SelectedRows(0)
+        If TempGridRow.Index < 0 Then Exit Sub
+        InitialMateria(TempGridRow.Index) = &HFFFFFFFFUI
+        TempGridRow.Cells(0).Value = ""
+        TempGridRow.Cells(1).Value = ""
     End Sub
 
     Private Sub StartingMateriaAP_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles StartingMateriaAP.ValueChanged

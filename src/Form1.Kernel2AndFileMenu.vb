@@ -178,28 +178,28 @@ Partial Public Class Form1
         Dim Code(32767) As Byte, Offset As Short, counter As Byte
         Dim start, buffOff, finishFrame As Short
         Dim header As Byte
-        Dim bitpool As Short, lastOff As Short, buffSz As Byte, sFr As Byte
+        Dim bitpool As Short, lastOff As Short, buffSz As Byte, Piece As Byte
         Dim Code2(32767) As Byte, tmp() As Byte
-        Dim Ident(3) As Byte
+        Dim LengthHeader(3) As Byte
         '=========================================================================
         '				MOGGLE TO CALCULATE COMPRESSION LAYER
         '=========================================================================
         'Insert all byte groups to code array for KERNEL2.BIN
         'This is order specific, be trow off by one byte
-        sFr = 9
+        Piece = 9
         ' Pieces 9 through 26 are packed in ascending order, each preceded by its length as a
         ' 4-byte little-endian value; these are the same piece numbers the PC handler loads names
         ' and descriptions from.
         Do
-            Code(Offset) = OpenKernelpieces(sFr).Length And &HFF
-            Code(Offset + 1) = OpenKernelpieces(sFr).Length >> 8 And &HFF
-            Code(Offset + 2) = OpenKernelpieces(sFr).Length >> 16 And &HFF
-            Code(Offset + 3) = OpenKernelpieces(sFr).Length >> 24 And &HFF
+            Code(Offset) = OpenKernelpieces(Piece).Length And &HFF
+            Code(Offset + 1) = OpenKernelpieces(Piece).Length >> 8 And &HFF
+            Code(Offset + 2) = OpenKernelpieces(Piece).Length >> 16 And &HFF
+            Code(Offset + 3) = OpenKernelpieces(Piece).Length >> 24 And &HFF
             Offset = Offset + 4
-            OpenKernelpieces(sFr).CopyTo(Code, Offset)
-            Offset = Offset + OpenKernelpieces(sFr).Length
-            sFr = sFr + 1
-        Loop Until sFr > 26
+            OpenKernelpieces(Piece).CopyTo(Code, Offset)
+            Offset = Offset + OpenKernelpieces(Piece).Length
+            Piece = Piece + 1
+        Loop Until Piece > 26
         ' Offset is a Short, so the packed pieces and their length prefixes must stay within 32767
         ' bytes.
         ReDim Preserve Code(Offset - 1)
@@ -219,8 +219,8 @@ Partial Public Class Form1
             counter = 0
             Do
                 ' lastOff is only updated when a match is found, so it is read only right after
-                ' buffersub returns non-zero.
-                buffSz = buffersub(Code, finishFrame, lastOff)
+                ' FindLongestMatch returns non-zero.
+                buffSz = FindLongestMatch(Code, finishFrame, lastOff)
 
                 If buffSz > 0 Then
                     ReDim Preserve tmp(tmp.Length + 1)
@@ -259,26 +259,26 @@ Partial Public Class Form1
         '=========================================================================
         'Save KERNEL2.BIN
         'We need to clear the read-only attribute before writing KERNEL2.BIN
-        Ident(0) = Code2.Length And &HFF
-        Ident(1) = Code2.Length >> 8 And &HFF
-        Ident(2) = Code2.Length >> 16 And &HFF
-        Ident(3) = Code2.Length >> 24 And &HFF
+        LengthHeader(0) = Code2.Length And &HFF
+        LengthHeader(1) = Code2.Length >> 8 And &HFF
+        LengthHeader(2) = Code2.Length >> 16 And &HFF
+        LengthHeader(3) = Code2.Length >> 24 And &HFF
         ' Inserting "2" four characters from the end turns "KERNEL.BIN" into "KERNEL2.BIN"; the
         ' read-only flag of an existing file is cleared first or the write would throw.
         If My.Computer.FileSystem.FileExists(KERNELLOC.Insert(KERNELLOC.Length - 4, "2")) Then SetAttr(KERNELLOC.Insert(KERNELLOC.Length - 4, "2"), GetAttr(KERNELLOC.Insert(KERNELLOC.Length - 4, "2")) And Not FileAttribute.ReadOnly)
         ' The first write replaces the file with the 4-byte little-endian compressed length; the
         ' second appends the compressed blocks after it.
-        My.Computer.FileSystem.WriteAllBytes(KERNELLOC.Insert(KERNELLOC.Length - 4, "2"), Ident, False)
+        My.Computer.FileSystem.WriteAllBytes(KERNELLOC.Insert(KERNELLOC.Length - 4, "2"), LengthHeader, False)
         My.Computer.FileSystem.WriteAllBytes(KERNELLOC.Insert(KERNELLOC.Length - 4, "2"), Code2, True)
         ProgressBar1.Value = 0
     End Sub
 
     '*********************************************************************************************************************************************/
-    'Name: buffersub																												       */
+    'Name: FindLongestMatch																												       */
     '*********************************************************************************************************************************************/
     '//Returns the length of the longest match found (0 if none), and updates offset to point to the begin of the match
     '//Offset is left unchanged at all other times.
-    Public Function buffersub(ByRef buffer() As Byte, ByVal startbuffer As Short, ByRef offset As Short) As Byte
+    Public Function FindLongestMatch(ByRef buffer() As Byte, ByVal startbuffer As Short, ByRef offset As Short) As Byte
 
         ' No match may start at position 0 or where fewer than three bytes remain, so a byte at
         ' those positions can only be emitted as a literal.
@@ -618,7 +618,7 @@ Partial Public Class Form1
         WithText.Enabled = True
 
         Dim commandpos, attackpos, itempos, materiapos, KeyItemPos, BattleTextPos As Short
-        Dim weaponpos, armorpos, accessorypos, attackdmgpos As Short
+        Dim weaponpos, armorpos, accessorypos, SummonAttackNamePos As Short
 
         commandpos = CommandList.SelectedIndex
         attackpos = AttackList.SelectedIndex
@@ -629,7 +629,7 @@ Partial Public Class Form1
         materiapos = MateriaList.SelectedIndex
         KeyItemPos = KeyItemList.SelectedIndex
         BattleTextPos = BattleTextList.SelectedIndex
-        attackdmgpos = SummonAttackNamesList.SelectedIndex
+        SummonAttackNamePos = SummonAttackNamesList.SelectedIndex
 
         ' Clearing the lists resets their selections, which is why the indices are saved above and
         ' put back after reloading.
@@ -656,7 +656,7 @@ Partial Public Class Form1
         MateriaList.SelectedIndex = materiapos
         KeyItemList.SelectedIndex = KeyItemPos
         BattleTextList.SelectedIndex = BattleTextPos
-        SummonAttackNamesList.SelectedIndex = attackdmgpos
+        SummonAttackNamesList.SelectedIndex = SummonAttackNamePos
     End Sub
     Private Sub RadioButtonPC_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RadioButtonPC.CheckedChanged
         If Not sender.checked Then Exit Sub
@@ -666,8 +666,8 @@ Partial Public Class Form1
         CreateKERNELBINAndKernel2binPiecesToolStripMenuItem.Enabled = True
         WithText.Enabled = False
         Dim commandpos, attackpos, itempos, materiapos, KeyItemPos, BattleTextPos As Short
-        Dim weaponpos, armorpos, accessorypos, attackdmgpos As Short
-        Dim [lib] As String
+        Dim weaponpos, armorpos, accessorypos, SummonAttackNamePos As Short
+        Dim KernelLoc2 As String
 
         commandpos = CommandList.SelectedIndex
         attackpos = AttackList.SelectedIndex
@@ -678,7 +678,7 @@ Partial Public Class Form1
         materiapos = MateriaList.SelectedIndex
         KeyItemPos = KeyItemList.SelectedIndex
         BattleTextPos = BattleTextList.SelectedIndex
-        attackdmgpos = SummonAttackNamesList.SelectedIndex
+        SummonAttackNamePos = SummonAttackNamesList.SelectedIndex
 
         SeparateKernel2()
 
@@ -696,25 +696,25 @@ Partial Public Class Form1
 
         ' e.g. "C:\KERNEL.BIN" gives "C:\KERNEL2.BIN", so command names load from
         ' "C:\KERNEL2.BIN17"; the numbers 9 to 26 match the pieces Create_kernel2 packs.
-        [lib] = KERNELLOC.Insert(KERNELLOC.Length - 4, "2")
-        Load_Command_Names([lib] & "17")
-        Load_Command_Desc([lib] & "9")
-        Load_Attack_Names([lib] & "18")
-        Load_Attack_Desc([lib] & "10")
-        Load_Item_Names([lib] & "19")
-        Load_Item_Desc([lib] & "11")
-        Load_Weapon_Names([lib] & "20")
-        Load_Weapon_Desc([lib] & "12")
-        Load_Armor_Names([lib] & "21")
-        Load_Armor_Desc([lib] & "13")
-        Load_Accessory_Names([lib] & "22")
-        Load_Accessory_Desc([lib] & "14")
-        Load_Materia_Names([lib] & "23")
-        Load_Materia_Desc([lib] & "15")
-        Load_KeyItem_Desc([lib] & "16")
-        Load_KeyItem_Name([lib] & "24")
-        Load_Battle_Text([lib] & "25")
-        Load_Summon_Attack_Names([lib] & "26")
+        KernelLoc2 = KERNELLOC.Insert(KERNELLOC.Length - 4, "2")
+        Load_Command_Names(KernelLoc2 & "17")
+        Load_Command_Desc(KernelLoc2 & "9")
+        Load_Attack_Names(KernelLoc2 & "18")
+        Load_Attack_Desc(KernelLoc2 & "10")
+        Load_Item_Names(KernelLoc2 & "19")
+        Load_Item_Desc(KernelLoc2 & "11")
+        Load_Weapon_Names(KernelLoc2 & "20")
+        Load_Weapon_Desc(KernelLoc2 & "12")
+        Load_Armor_Names(KernelLoc2 & "21")
+        Load_Armor_Desc(KernelLoc2 & "13")
+        Load_Accessory_Names(KernelLoc2 & "22")
+        Load_Accessory_Desc(KernelLoc2 & "14")
+        Load_Materia_Names(KernelLoc2 & "23")
+        Load_Materia_Desc(KernelLoc2 & "15")
+        Load_KeyItem_Desc(KernelLoc2 & "16")
+        Load_KeyItem_Name(KernelLoc2 & "24")
+        Load_Battle_Text(KernelLoc2 & "25")
+        Load_Summon_Attack_Names(KernelLoc2 & "26")
 
         CommandList.SelectedIndex = commandpos
         AttackList.SelectedIndex = attackpos
@@ -725,7 +725,7 @@ Partial Public Class Form1
         MateriaList.SelectedIndex = materiapos
         KeyItemList.SelectedIndex = KeyItemPos
         BattleTextList.SelectedIndex = BattleTextPos
-        SummonAttackNamesList.SelectedIndex = attackdmgpos
+        SummonAttackNamesList.SelectedIndex = SummonAttackNamePos
     End Sub
 
     Private Sub AboutToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AboutToolStripMenuItem.Click

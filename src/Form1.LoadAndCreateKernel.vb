@@ -131,18 +131,18 @@ Partial Public Class Form1
                 Next
                 UnLZS(pieceheaderpassthrough, DecompressedPieceBlock)
                 ' i2 is read after its loop has finished to advance fpos.
-                Dim fpos As UInteger = 0 : Dim pieceoffset As UInteger = 0 : Dim i2 As Object
+                Dim fpos As UInteger = 0 : Dim textpiecelength As UInteger = 0 : Dim i2 As Object
                 For i = 9 To 26
                     ' Inside the decompressed block, pieces 9 to 26 follow in order, each as a
                     ' 4-byte little-endian length and then its data.
-                    pieceoffset = DecompressedPieceBlock(fpos + 3) * 16777216UI + DecompressedPieceBlock(fpos + 2) * 65536 + DecompressedPieceBlock(fpos + 1) * 256 + DecompressedPieceBlock(fpos)
-                    Dim Temppieceholder(pieceoffset - 1) As Byte
+                    textpiecelength = DecompressedPieceBlock(fpos + 3) * 16777216UI + DecompressedPieceBlock(fpos + 2) * 65536 + DecompressedPieceBlock(fpos + 1) * 256 + DecompressedPieceBlock(fpos)
+                    Dim Temppieceholder(textpiecelength - 1) As Byte
                     fpos += 4
-                    For i2 = 0 To pieceoffset - 1
+                    For i2 = 0 To textpiecelength - 1
                         Temppieceholder(i2) = DecompressedPieceBlock(fpos + i2)
                     Next
                     OpenKernelpieces(i) = Temppieceholder
-                    ' After the For loop the counter holds pieceoffset, so this moves fpos past
+                    ' After the For loop the counter holds textpiecelength, so this moves fpos past
                     ' the piece data. For example, a 4-byte length of 1200 moves fpos from 4 to
                     ' 1204.
                     fpos += i2
