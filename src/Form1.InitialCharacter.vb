@@ -59,7 +59,7 @@ Partial Public Class Form1
     End Sub
     Private Sub InitialCharacterNames_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles InitialCharacterNames.SelectedIndexChanged
         Dim SlotName As String
-        Dim pctMateria As New PictureBox
+        Dim pctMateria As PictureBox
         With InitialCharacterNames
             ' SelectedIndex is -1 when nothing is selected, and indexing the data with it would
             ' fail.
@@ -210,7 +210,7 @@ Partial Public Class Form1
     Private Sub InitialCharacterWeapon_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles InitialCharacterWeapon.SelectedIndexChanged
         ' NONE, the last entry, has no slots: its pictures show empty. It is still stored below.
         If sender.selectedindex < (sender.items.count - 1) Then
-            Dim pctMateria As New PictureBox
+            Dim pctMateria As PictureBox
             For i As Byte = 0 To 7
                 ' A positive slot value is the MateriaLinks image for that slot. Zero means no slot,
                 ' and a negative value shows image 5.
@@ -246,7 +246,7 @@ Partial Public Class Form1
     Private Sub InitialCharacterArmor_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles InitialCharacterArmor.SelectedIndexChanged
         ' NONE, the last entry, has no slots: its pictures show empty. It is still stored below.
         If sender.selectedindex < (sender.items.count - 1) Then
-            Dim pctMateria As New PictureBox
+            Dim pctMateria As PictureBox
             For i As Byte = 0 To 7
                 ' Armor values 1 to 7 pick a link image and 0 means no slot. Any other value shows
                 ' image 5.

@@ -146,7 +146,7 @@ Partial Public Class Form1
                 x = x + 1
                 ' The low six bits plus 2 give how far back from this operand byte the copy
                 ' starts. For operand &H45 the copy starts 7 bytes back and takes 6 bytes.
-                RemX = ((NameArray(x) And Val("&H3F")) + 2)
+                RemX = ((NameArray(x) And &H3F) + 2)
                 ' The top two bits of the operand choose the copy length: 4, 6, 8 or 10 bytes.
                 NameLength = (NameArray(x) >> 6) * 2 + 4
                 For y = 0 To NameLength - 1

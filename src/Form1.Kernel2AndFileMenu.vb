@@ -176,8 +176,7 @@ Partial Public Class Form1
     End Sub
     Private Sub Create_kernel2()
         Dim Code(32767) As Byte, Offset As Short, counter As Byte
-        Dim start, buffOff, finishFrame As Short
-        Dim header As Byte
+        Dim start, finishFrame As Short
         Dim bitpool As Short, lastOff As Short, buffSz As Byte, Piece As Byte
         Dim Code2(32767) As Byte, tmp() As Byte
         Dim LengthHeader(3) As Byte
@@ -214,7 +213,6 @@ Partial Public Class Form1
             ' Each block is one flag byte followed by up to eight items; the last block may hold
             ' fewer when the data runs out.
             ReDim tmp(0)
-            header = 0
             tmp(0) = 0
             counter = 0
             Do
@@ -234,8 +232,6 @@ Partial Public Class Form1
                     ' with bitpool 482 gives &H14.
                     tmp(tmp.Length - 1) = (((bitpool >> 4) And &HF0) + buffSz - 3)
                     finishFrame = finishFrame + buffSz
-                    buffOff = buffSz
-                    header = header + 1
                 ElseIf finishFrame < Code.Length Then
                     ReDim Preserve tmp(tmp.Length)
                     tmp(tmp.Length - 1) = Code(finishFrame)
@@ -307,9 +303,6 @@ Partial Public Class Form1
                 'if we have a new longest match then update the best matched length
                 'and offset
                 If (i > best_match_len) Then
-                    If startbuffer > 299 Then
-                        offset = 342
-                    End If
                     ' j walks backwards from the nearest byte, and a candidate replaces the best
                     ' only when strictly longer, so ties keep the nearest match.
                     best_match_len = i

@@ -492,7 +492,7 @@ Partial Public Class Form1
         sourcelen = source.Length
         ' This is the size bound for level-9 output. For example, 1000 input bytes give a
         ' 1022-byte buffer.
-        destinationLen = Math.Ceiling(CDbl(source.Length * 1.01 + 12))
+        destinationLen = Math.Ceiling(source.Length * 1.01 + 12)
 
         ReDim destination(destinationLen - 1)
         ' use automatic compresing. Gzip should handle this correctly
@@ -518,7 +518,6 @@ Partial Public Class Form1
             Array.Copy(keep, 0, destination, 0, 10)
 
             ' calculate the crc value
-            crc = 0
             ' The CRC covers the uncompressed input, as gzip requires. For example, "123456789"
             ' gives &HCBF43926.
             crc = update_crc(source, sourcelen)
@@ -579,7 +578,7 @@ Partial Public Class Form1
         Dim n, k As Integer
 
         For n = 0 To 255
-            c = CUInt(n)
+            c = n
 
             For k = 0 To 7
                 If ((c And 1) <> 0) Then

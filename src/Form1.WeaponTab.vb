@@ -178,7 +178,7 @@ Partial Public Class Form1
         If WeaponStatusAttack.Focused = False Then Exit Sub
         ' Indices 0 to 31 are stored as they are. Any later item is stored as 255, which the load
         ' step clamps back to the last item.
-        If WeaponStatusAttack.SelectedIndex < 32 Then Weapon(5, WeaponList.SelectedIndex) = WeaponStatusAttack.SelectedIndex Else Weapon(5, WeaponList.SelectedIndex) = CByte(255)
+        If WeaponStatusAttack.SelectedIndex < 32 Then Weapon(5, WeaponList.SelectedIndex) = WeaponStatusAttack.SelectedIndex Else Weapon(5, WeaponList.SelectedIndex) = 255
     End Sub
 
     Private Sub WeaponMateriaGrowth_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles WeaponMateriaGrowth.SelectedIndexChanged
