@@ -1,7 +1,3 @@
-Imports System.Drawing.Drawing2D
-Imports System.Drawing.Text
-Imports System.Drawing.Imaging
-Imports System.Media
 Partial Public Class Form1
     Inherits System.Windows.Forms.Form
 

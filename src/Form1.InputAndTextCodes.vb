@@ -1,6 +1,3 @@
-Imports System.Math
-Imports System.ComponentModel
-
 Partial Public Class Form1
     Inherits System.Windows.Forms.Form
 
