@@ -1,16 +1,8 @@
 Partial Public Class Form1
     Inherits System.Windows.Forms.Form
 
-    ''' <summary>
-    ''' WithEvents lets handlers attach through Handles clauses; assigning a new control to one of
-    ''' these fields moves those handlers to the new control and detaches them from the old one.
-    ''' </summary>
     Friend WithEvents CheckBox16 As System.Windows.Forms.CheckBox
     Friend WithEvents GroupBox9 As System.Windows.Forms.GroupBox
-    ''' <summary>
-    ''' Each element flag is its own field rather than an array element, so code that reads or sets
-    ''' them all must name each checkbox.
-    ''' </summary>
     Friend WithEvents AccessoryElemHidden As System.Windows.Forms.CheckBox
     Friend WithEvents AccessoryElemShout As System.Windows.Forms.CheckBox
     Friend WithEvents AccessoryElemPunch As System.Windows.Forms.CheckBox
@@ -28,10 +20,6 @@ Partial Public Class Form1
     Friend WithEvents AccessoryElemIce As System.Windows.Forms.CheckBox
     Friend WithEvents AccessoryElemFire As System.Windows.Forms.CheckBox
     Friend WithEvents GroupBox10 As System.Windows.Forms.GroupBox
-    ''' <summary>
-    ''' Each status is a separate field, so adding or renaming a status means changing every place
-    ''' that lists these names.
-    ''' </summary>
     Friend WithEvents AttackStatusSilence As System.Windows.Forms.CheckBox
     Friend WithEvents AttackStatusConfusion As System.Windows.Forms.CheckBox
     Friend WithEvents AttackStatusFury As System.Windows.Forms.CheckBox
@@ -64,10 +52,6 @@ Partial Public Class Form1
     Friend WithEvents AttackStatusReflect As System.Windows.Forms.CheckBox
     Friend WithEvents AttackStatusMBarrier As System.Windows.Forms.CheckBox
     Friend WithEvents AttackStatusBarrier As System.Windows.Forms.CheckBox
-    ''' <summary>
-    ''' These are plain TextBox fields, so nothing in their type limits input to hexadecimal digits;
-    ''' the Text must be parsed and checked wherever it is read.
-    ''' </summary>
     Friend WithEvents AttackCameraSing As System.Windows.Forms.TextBox
     Friend WithEvents AttackCameraMult As System.Windows.Forms.TextBox
 End Class

@@ -2,11 +2,6 @@ Partial Public Class Form1
     Inherits System.Windows.Forms.Form
 
 #Region "Attack"
-    ''' <summary>
-    ''' These are WithEvents fields, so each Handles clause follows the field. Assigning a different
-    ''' control detaches the handlers from the old one and attaches them to the new one. While a
-    ''' field holds Nothing, no handler for it runs.
-    ''' </summary>
     Friend WithEvents AttackDamage As System.Windows.Forms.ComboBox
     Friend WithEvents AttackStrength As System.Windows.Forms.TextBox
     Friend WithEvents AttackImpactSound As System.Windows.Forms.TextBox
@@ -44,11 +39,6 @@ Partial Public Class Form1
     Friend WithEvents Label27 As System.Windows.Forms.Label
 #End Region
 #Region "Items"
-    ''' <summary>
-    ''' Friend scope lets any code in this assembly read or replace these controls, not only this
-    ''' form. Renaming one of these fields also means renaming it in every Handles clause that names
-    ''' it, or the build fails.
-    ''' </summary>
     Friend WithEvents GroupBox12 As System.Windows.Forms.GroupBox
     Friend WithEvents ItemPropUnused5 As System.Windows.Forms.CheckBox
     Friend WithEvents ItemPropUnused4 As System.Windows.Forms.CheckBox
