@@ -328,8 +328,7 @@ Partial Public Class Form1
         Form2.Show()
     End Sub
     Private Sub List_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles CommandList.KeyPress, AttackList.KeyPress, ItemList.KeyPress, WeaponList.KeyPress, ArmorList.KeyPress, AccessoryList.KeyPress, MateriaList.KeyPress
-        ' Chr(13) is the Enter key.
-        If e.KeyChar = Chr(13) Then
+        If e.KeyChar = ControlChars.Cr Then
             Evoke_Raw_Form()
         End If
     End Sub
