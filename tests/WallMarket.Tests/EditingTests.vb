@@ -1,5 +1,5 @@
 ''' <summary>
-''' The job "edit a table": each tab's controls, raised as the user's action raises them, write the
+''' Editing a table: each tab's controls, raised as the user's action raises them, write the
 ''' table, and the edit shows again after picking another entry and coming back. Then the rules
 ''' the editing rests on: bit numbering, inverted bits, the "None" entries, the boxes' key filters
 ''' and limits, and the packing of the starting items and materia.
@@ -38,7 +38,7 @@ Public Class EditingTests
         Harness.Click(form.TabControl1)
     End Sub
 
-    ' ---------------------------------------------------------------- A. each tab's editing job
+    ' ---------------------------------------------------------------- Each tab's editing
 
     <Fact>
     Public Sub CommandTargetMenuAndCamera()
@@ -317,7 +317,7 @@ Public Class EditingTests
         End Try
     End Sub
 
-    ' ---------------------------------------------------------------- B. the rules beneath
+    ' ---------------------------------------------------------------- The rules beneath
 
     ' A flag number counts on across the bytes of its field: element 9 is bit 1 of the second
     ' byte, status 30 bit 6 of the fourth. The other bytes and bits stay; a second click clears it.

@@ -1,4 +1,4 @@
-''' <summary>Issue "PC edition: the texts in KERNEL2.BIN": written by Create kernel2.bin, read by choosing PC.</summary>
+''' <summary>The PC edition's texts in KERNEL2.BIN: written by Create kernel2.bin, read by choosing PC.</summary>
 Public Class Kernel2Tests
 
     Private Shared Function Kernel2(kernel As String) As String

@@ -1,4 +1,4 @@
-''' <summary>Issue "Create KERNEL.BIN, and the piece files": what the program writes, read back.</summary>
+''' <summary>Create KERNEL.BIN and the piece files: what the program writes, read back.</summary>
 Public Class KernelWriteTests
 
     ' Text tables: section, entry count.

@@ -1,4 +1,4 @@
-''' <summary>The job "open a KERNEL.BIN": the tables, the lists and the selected entry's values.</summary>
+''' <summary>Opening a KERNEL.BIN: the tables, the lists and the selected entry's values.</summary>
 Public Class OpenKernelTests
     Implements IDisposable
 
