@@ -251,8 +251,6 @@ Partial Public Class Form1
         If (e.KeyCode = Keys.Enter) AndAlso KeyItemNameList.SelectedIndex >= 0 Then
             KeyItemNameList.Items(KeyItemNameList.SelectedIndex) = KeyItemName.Text
         End If
-        If (e.KeyCode = Keys.F2) Then
-        End If
     End Sub
 
     Private Sub KeyItemList_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles KeyItemList.SelectedIndexChanged
@@ -269,8 +267,6 @@ Partial Public Class Form1
         ' names.
         If (e.KeyCode = Keys.Enter) AndAlso KeyItemList.SelectedIndex >= 0 Then
             KeyItemList.Items(KeyItemList.SelectedIndex) = KeyItemDesc.Text
-        End If
-        If (e.KeyCode = Keys.F2) Then
         End If
     End Sub
 #End Region
